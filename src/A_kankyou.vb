@@ -1,4 +1,8 @@
 Module A_kankyou
+    ' Prize names and images: slots 0 to 17, the 残念 and ハズレ entries included.
+    Public Const MAX_GAME As Integer = 18
+    ' Win sounds, one a prize.
+    Public Const MAX_ATASND As Integer = 16
 
     ''' <summary>
     ''' Reads KANKYOU1.REC from the program folder into the general timing and switch settings.

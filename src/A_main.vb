@@ -5,13 +5,8 @@ Imports System.IO
 Imports Microsoft.VisualBasic.FileIO
 
 Module A_main
+    Public Const MAIN_TITLE As String = "すろろっと"
     Public WIN_NO As Integer
-    ''' <summary>
-    ''' Index 0 returns the primary screen width in pixels and index 1 the height. GAM_W and GAM_H
-    ''' are compared against these values.
-    ''' </summary>
-    Public Declare Function GetSystemMetrics Lib "user32" (ByVal nIndex As Integer) As Integer
-    Public Declare Function ShowCursor Lib "user32" (ByVal bShow As Integer) As Integer
     Public Atause(17) As Short
     Public PFNM(2, 15) As String
     Public PI_W(2, 15) As Integer
@@ -456,6 +451,59 @@ QQQ:
                            MsgBoxStyle.Critical)
         Exit Sub
     End Sub
+    ''' <summary>
+    ''' Reads SKANRI.REC field for field in KanriWrite's order. A missing or bad file gives a message
+    ''' and the defaults of KanriDataInit, which writes the file again.
+    ''' </summary>
+    Public Sub KanriRead()
+        Dim FLName As String
+        Dim sFLL As Integer
+        Dim K As Integer
+        Dim filenumber As Integer = FreeFile()
+        On Error GoTo AAA
+        FLName = My.Application.Info.DirectoryPath & "\" & "SKANRI.REC"
+        FileClose(filenumber)
+        FileOpen(filenumber, FLName, OpenMode.Input)
+        For sFLL = 0 To 2
+            For K = 0 To 15
+                Input(filenumber, PFNM(sFLL, K))
+                Input(filenumber, PI_W(sFLL, K))
+                Input(filenumber, PI_H(sFLL, K))
+                Input(filenumber, PI_WT(sFLL, K))
+                Input(filenumber, PI_HT(sFLL, K))
+            Next
+        Next
+        Input(filenumber, Drm_suu)
+        Input(filenumber, DRM_W)
+        Input(filenumber, DRM_H)
+        Input(filenumber, GAM_W)
+        Input(filenumber, GAM_H)
+        Input(filenumber, DisPlayMode)
+        Input(filenumber, InitPlay)
+        Input(filenumber, 初回登録)
+        Input(filenumber, CtsMode)
+        Input(filenumber, SgFlName)
+        FileClose(filenumber)
+        Exit Sub
+AAA:    FileClose(filenumber)
+        Dim res As Long = MsgBox("管理データが不正です。(SKANRI.REC)" & vbCrLf & "出荷時に戻します。", MsgBoxStyle.Critical, "FileRead")
+        KanriDataInit()
+    End Sub
+    ''' <summary>
+    ''' Sets the command lines of the system's playback (VolSndNam) and recording (VolCtlNam) volume
+    ''' controls that the sound dialogs run with Shell.
+    ''' </summary>
+    Public Function VolSet() As Boolean
+        Dim SysDir As String = Environment.SystemDirectory & "\"
+        If OsLevel = 1 Then
+            VolSndNam = SysDir & "sndvol32.exe"
+            VolCtlNam = SysDir & "sndvol32.exe /r"
+        Else
+            VolSndNam = SysDir & "sndvol.exe"
+            VolCtlNam = SysDir & "control.exe mmsys.cpl,,1"
+        End If
+        Return True
+    End Function
     Public Sub KanriDataInit()
         GAM_W = GetSystemMetrics(0)
         GAM_H = GetSystemMetrics(1)
@@ -864,7 +912,7 @@ BBB:    FileClose(filenumber)
             Return 0
         End If
 
-        Dim Source As Bitmap = New Bitmap(Image.FromFile(PFNM(0, 0)))
+        Dim Source As Bitmap = New Bitmap(Image.FromFile(PFNM(0, 0).Replace("\", "/")))
         Dim Color1 As Color
         Dim CollVal As Long
 

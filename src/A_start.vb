@@ -156,11 +156,11 @@ Module A_start
 
         '通常起動
         If LoadPara(2) = "/9" Then
-            OS_Level = 5
+            OsLevel = 5
             Dim buf As String
             buf = My.Computer.Info.OSFullName
-            ' OS_Level is 1 on Windows XP and 5 otherwise.
-            If InStr(buf, "Windows XP") > 0 Then OS_Level = 1
+            ' OsLevel is 1 on Windows XP and 5 otherwise.
+            If InStr(buf, "Windows XP") > 0 Then OsLevel = 1
 
             Dim volResult As Boolean
             ' A load failure only shows a message, and the main screen still opens.

@@ -8,7 +8,6 @@ Module A_uty
     Public WinDrvSpc As Decimal
     Public DemID As String
     Public IDST As String
-    Public Declare Function timeGetTime Lib "winmm.dll" () As Long
     Public nStart As Long
     Public nEnd As Long
     Public FcEnd As Boolean

@@ -146,7 +146,7 @@ Public Class S_rnd3
                 Gexists(Idx) = False
             End If
             If Gexists(Idx) Then
-                PicBk(Idx).Image = New Bitmap(Bitmap.FromFile(PFNM(DrmSetFlg, Idx)))
+                PicBk(Idx).Image = New Bitmap(Bitmap.FromFile(PFNM(DrmSetFlg, Idx).Replace("\", "/")))
             Else
                 PicBk(Idx).Image = Nothing
             End If
@@ -183,7 +183,7 @@ L0: '2014/12/12
         End If
 
         ' The file is opened only to read its size, then disposed at once.
-        GAMEN = System.Drawing.Bitmap.FromFile(PFNM(DrmSetFlg, NM))
+        GAMEN = System.Drawing.Bitmap.FromFile(PFNM(DrmSetFlg, NM).Replace("\", "/"))
         GAM_Hh = GAMEN.Height
         GAM_Ww = GAMEN.Width
         GAMEN.Dispose()
@@ -274,7 +274,7 @@ L0: '2014/12/12
             '選択された画像ファイルを読み込む
             PFNM(DrmSetFlg, Gindex) = dlg.FileName
             Atause(Gindex) = 1
-            PicBk(Gindex).Image = New Bitmap(Bitmap.FromFile(PFNM(DrmSetFlg, Gindex)))
+            PicBk(Gindex).Image = New Bitmap(Bitmap.FromFile(PFNM(DrmSetFlg, Gindex).Replace("\", "/")))
         End If
         ' This lets the form repaint after the dialog closes and before the details are
         ' recalculated.
@@ -302,7 +302,7 @@ L0: '2014/12/12
 
             End Select
             'Save
-            PICBOX.Image.Save(FASF, Drawing.Imaging.ImageFormat.Bmp)
+            PICBOX.Image.Save(FASF.Replace("\", "/"), Drawing.Imaging.ImageFormat.Bmp)
         Catch ex As Exception
             Dim result As Long
             result = MsgBox("ドラム画像データが保存できません！", MsgBoxStyle.Exclamation, "エラー")
@@ -366,19 +366,19 @@ L0: '2014/12/12
             For ix = 0 To Val(NUN1.Text) + 1
 
                 If ix = Val(NUN1.Text) Then
-                    GAM_GR0 = System.Drawing.Image.FromFile(PFNM(DrmSetFlg, 0))
+                    GAM_GR0 = System.Drawing.Image.FromFile(PFNM(DrmSetFlg, 0).Replace("\", "/"))
                     g.DrawImage(GAM_GR0, 1, 1 + ix * DRM_H, DRM_H, DRM_H)
                     GAM_GR0.Dispose()
                 End If
 
                 If ix = Val(NUN1.Text) + 1 Then 'ダミー()
-                    GAM_GR1 = System.Drawing.Image.FromFile(PFNM(DrmSetFlg, 1))
+                    GAM_GR1 = System.Drawing.Image.FromFile(PFNM(DrmSetFlg, 1).Replace("\", "/"))
                     g.DrawImage(GAM_GR1, 1, 1 + ix * DRM_H, DRM_H, DRM_H)
                     GAM_GR1.Dispose()
                 End If
 
                 If ix < Val(NUN1.Text) Then
-                    GAM_GR = System.Drawing.Image.FromFile(PFNM(DrmSetFlg, ix))
+                    GAM_GR = System.Drawing.Image.FromFile(PFNM(DrmSetFlg, ix).Replace("\", "/"))
                     g.DrawImage(GAM_GR, 1, 1 + ix * DRM_H, DRM_H, DRM_H)
                     GAM_GR.Dispose()
                 End If

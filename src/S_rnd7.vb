@@ -2,7 +2,6 @@ Imports System.Drawing.Drawing2D
 Imports System.IO
 
 Public Class S_rnd7
-    Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As UInteger, ByVal hwndCallback As Integer) As Integer
 
     Public Property SampleRate() As Integer
         Get

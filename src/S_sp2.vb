@@ -79,7 +79,7 @@ Public Class S_sp2
         '画像の設定
         For UConndort1 As Int16 = 0 To 17
             If A_main.Atause(UConndort1) = 1 Then
-                PicBk(UConndort1).Image = New Bitmap(System.Drawing.Image.FromFile(A_main.AtaGam(UConndort1)))
+                PicBk(UConndort1).Image = New Bitmap(System.Drawing.Image.FromFile(A_main.AtaGam(UConndort1).Replace("\", "/")))
             End If
         Next
 
@@ -177,7 +177,7 @@ ErrorHandler:
             LB12.Text = "ファイルサイズ : " & Format(FileLen(A_main.AtaGam(Gindex)), "#,###") & " Byte"
 
             '現在のBOXサイズ
-            PIC99.Image = New Bitmap(System.Drawing.Image.FromFile(A_main.AtaGam(Gindex)))
+            PIC99.Image = New Bitmap(System.Drawing.Image.FromFile(A_main.AtaGam(Gindex).Replace("\", "/")))
 
             '画像データの大きさを管理（-2はボーダー部を削っている)
             Dim W1 As Long = PIC99.Width - 2
@@ -206,7 +206,7 @@ ErrorHandler:
                 'ファイルが有ったら選択に変換しておく
                 A_main.AtaGam(Gindex) = ofd.FileName
                 A_main.Atause(Gindex) = 1
-                PicBk(Gindex).Image = New Bitmap(System.Drawing.Image.FromFile(A_main.AtaGam(Gindex)))             '画像の表示
+                PicBk(Gindex).Image = New Bitmap(System.Drawing.Image.FromFile(A_main.AtaGam(Gindex).Replace("\", "/")))             '画像の表示
             End If
         End With
 

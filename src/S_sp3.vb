@@ -6,8 +6,6 @@ Public Class S_sp3
     Private PreTxt As String
     Private TstR1 As Boolean
 
-    '**WIN API**
-    Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
 
     '**コントロール配列**
     Dim TxtN(15) As String

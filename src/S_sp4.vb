@@ -156,7 +156,7 @@ Public Class S_sp4
             ' setting after it.
             If TrsFlg = True Then ' 透明
                 Me.OPA1.Checked = True
-                PIC1.Image = System.Drawing.Image.FromFile(TransFlname)
+                PIC1.Image = System.Drawing.Image.FromFile(TransFlname.Replace("\", "/"))
             Else
                 Me.OPA2.Checked = True
             End If
@@ -215,7 +215,7 @@ Public Class S_sp4
             TXT1.Text = BackGamFNM
             If BackGamUse = True Then
                 OP1.Checked = True
-                PIC1.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM))
+                PIC1.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM.Replace("\", "/")))
             Else
                 OP2.Checked = True
                 PIC1.Invalidate()
@@ -327,7 +327,7 @@ Public Class S_sp4
             BackGamUse = True
             ' There is no error handling here: an empty or missing BackGamFNM makes FromFile
             ' throw.
-            PIC1.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM))
+            PIC1.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM.Replace("\", "/")))
             Call PICT_CAL1() ' 画像サイズの解析
         End If
 
@@ -364,7 +364,7 @@ Public Class S_sp4
             If oFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 BackGamFNM = oFileDialog.FileName
                 Me.TXT1.Text = BackGamFNM
-                Me.PIC1.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM))
+                Me.PIC1.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFNM.Replace("\", "/")))
                 Call PICT_CAL1()
             End If
         End With
@@ -377,7 +377,7 @@ Public Class S_sp4
         Dim Moji1, Moji2, Moji3 As String
 
         ' Only the size is needed. Disposing releases the file that Image.FromFile keeps open.
-        Pic = Image.FromFile(BackGamFNM) ' PICT FLE 決定
+        Pic = Image.FromFile(BackGamFNM.Replace("\", "/")) ' PICT FLE 決定
         PicW = Pic.Width : PicH = Pic.Height
         Pic.Dispose()
 
@@ -511,7 +511,7 @@ ERRSYORI:
             OPX2.Checked = True ' 表題非表示をオン
             OPZ2.Checked = True ' 停止文字非表示をオン
 
-            PIC1.Image = System.Drawing.Image.FromFile(TransFlname)
+            PIC1.Image = System.Drawing.Image.FromFile(TransFlname.Replace("\", "/"))
         End If
     End Sub
 

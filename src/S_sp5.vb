@@ -8,15 +8,6 @@ Public Class S_sp5
     Dim GKeisuu As Single
 
     Dim TstR1 As Boolean
-    ''' <summary>
-    ''' ANSI entry point of the MCI command API. Every call here passes a zero-length return buffer,
-    ''' so no reply text is read back.
-    ''' </summary>
-    Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" ( _
-        ByVal lpstrCommand As String, _
-        ByVal lpstrReturnString As String, _
-        ByVal uReturnLength As Integer, _
-        ByVal hwndCallback As Integer) As Integer
 
     Private Sub CmdTst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdTst.Click
         Dim WaitFnm As String
@@ -123,7 +114,7 @@ Public Class S_sp5
 
         If (TkGamUse = True) Then
             OP1.Checked = True
-            PIC1.Image = New Bitmap(Image.FromFile(TkGamFnm))
+            PIC1.Image = New Bitmap(Image.FromFile(TkGamFnm.Replace("\", "/")))
             PICT_CAL1()
         Else
             OP2.Checked = True
@@ -230,7 +221,7 @@ Err_1:
             'OKボタンがクリックされたとき
             TkGamFnm = FileDlg.FileName
             TXT1.Text = TkGamFnm
-            PIC1.Image = New Bitmap(Image.FromFile(TkGamFnm))
+            PIC1.Image = New Bitmap(Image.FromFile(TkGamFnm.Replace("\", "/")))
             PICT_CAL1()
         End If
         FileDlg = Nothing
@@ -250,7 +241,7 @@ Err_1:
         Dim Pico As Image
 
         ' Loaded only to read its size and then disposed, so the file is not held open.
-        Pico = Image.FromFile(TkGamFnm)
+        Pico = Image.FromFile(TkGamFnm.Replace("\", "/"))
         PicW1 = Pico.Width
         PicH1 = Pico.Height
         Pico.Dispose()

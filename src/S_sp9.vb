@@ -64,7 +64,7 @@ Public Class S_sp9
             Call Gamen_Set()
             Call Gamen_LBL()
             If BackGamUse = True Then
-                PIC1.Image = New Bitmap(Image.FromFile(BackGamFNM))
+                PIC1.Image = New Bitmap(Image.FromFile(BackGamFNM.Replace("\", "/")))
             Else
                 PIC1.Image = Nothing
             End If

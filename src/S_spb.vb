@@ -407,7 +407,7 @@ ErrorProgress:
             Gamen_LBL()
 
             If BackGamUse = True Then
-                PIC1.Image = New Bitmap(Image.FromFile(BackGamFNM))
+                PIC1.Image = New Bitmap(Image.FromFile(BackGamFNM.Replace("\", "/")))
             Else
                 PIC1.Image = Nothing
 

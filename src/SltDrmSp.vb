@@ -392,7 +392,7 @@ Public Class SltDrmSp
         End If
         If A_main.BackGamUse = True Then
             Me.BackgroundImageLayout = ImageLayout.Stretch
-            Me.BackgroundImage = New System.Drawing.Bitmap(System.Drawing.Image.FromFile(A_main.BackGamFNM))
+            Me.BackgroundImage = New System.Drawing.Bitmap(System.Drawing.Image.FromFile(A_main.BackGamFNM.Replace("\", "/")))
         End If
         Select Case A_main.BackMiSyu
             Case 0      '背景色使用時
@@ -431,7 +431,7 @@ Public Class SltDrmSp
             DRMG(wk).Width = A_main.DRM_W
             DRMG(wk).BackgroundImageLayout = ImageLayout.Stretch
         Next wk
-        baseImage = New System.Drawing.Bitmap(System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\drmwork.bmp"))
+        baseImage = New System.Drawing.Bitmap(System.Drawing.Image.FromFile((My.Application.Info.DirectoryPath & "\drmwork.bmp").Replace("\", "/")))
         DRMG(0).Image = baseImage
         DRMG(1).Image = baseImage
         DRMG(2).Image = baseImage

@@ -229,7 +229,7 @@ Public Class SltHyo
         LB1.Visible = False
         LB2.Visible = False
         Me.BackgroundImageLayout = ImageLayout.Stretch
-        Me.BackgroundImage = Image.FromFile(AtaGam(W_no - 1))
+        Me.BackgroundImage = Image.FromFile(AtaGam(W_no - 1).Replace("\", "/"))
     End Sub
     Private Sub Gamset_Sam()
         If KEY説明 = True Then '2022.5.7

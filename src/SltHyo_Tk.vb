@@ -2,11 +2,6 @@ Imports System.Runtime.InteropServices 'APIの使用に必要
 Public Class SltHyo_Tk
     Dim GAM_W2 As Integer '当該フォームの幅と高さを格納
     Dim GAM_H2 As Integer
-    '---< API宣言 >----------------------------------------------------
-    Private Declare Function mciSendString Lib "winmm.dll" Alias _
-            "mciSendStringA" (ByVal lpstrCommand As String, _
-            ByVal lpstrReturnString As String, ByVal uReturnLength _
-            As Integer, ByVal hwndCallback As Integer) As Integer
 
     Private Sub SltHyoTk_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
@@ -56,7 +51,7 @@ Public Class SltHyo_Tk
         '背景にする画像を指定
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.BackgroundImage = New System.Drawing.Bitmap( _
-            System.Drawing.Image.FromFile(A_main.TkGamFnm))
+            System.Drawing.Image.FromFile(A_main.TkGamFnm.Replace("\", "/")))
         If A_main.OutOpx = True Then
             OutTmrTK.Enabled = True
         Else

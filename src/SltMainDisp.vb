@@ -712,7 +712,7 @@ Public Class SltMainDisp
 
         If BackGamUse = True Then
             Me.BackgroundImageLayout = ImageLayout.Stretch
-            Me.BackgroundImage = New Bitmap(Image.FromFile(BackGamFNM))
+            Me.BackgroundImage = New Bitmap(Image.FromFile(BackGamFNM.Replace("\", "/")))
         End If
 
 
@@ -949,7 +949,7 @@ Public Class SltMainDisp
             If StpFrsh = True Then
                 If SD1 = SD2 And SD2 = SD3 Then         '当りの場合
                     If AtaGamUse(SD1 - 1) = True And Trim(AtaGam(SD1 - 1)) <> "" Then
-                        PIC1.Image = New Bitmap(Image.FromFile(AtaGam(SD1 - 1)))
+                        PIC1.Image = New Bitmap(Image.FromFile(AtaGam(SD1 - 1).Replace("\", "/")))
                     Else
                         PIC1.Image = Nothing
                     End If

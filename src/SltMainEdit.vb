@@ -208,7 +208,7 @@ Public Class SltMainEdit
         If TrsFlg = True Then Me.TransparencyKey = ColorTranslator.FromWin32(抽選背景色)
         If BackGamUse = True Then
             PIC1.SizeMode = PictureBoxSizeMode.CenterImage
-            PIC1.Image = New Bitmap(Image.FromFile(BackGamFNM))
+            PIC1.Image = New Bitmap(Image.FromFile(BackGamFNM.Replace("\", "/")))
         End If
 
     End Sub

@@ -63,8 +63,8 @@ Public Class Sltmenu
         ' TM1 rewrites LBTM every second. "hh" is the 12-hour format, so 15:04:05 shows as
         ' <03:04:05>.
         Me.DoubleBuffered = True                'タイマー起動にちらつき防止のため追記3/3
-        ' OS_Level stays 5 unless OSFullName contains "Windows XP", which gives 1.
-        OS_Level = 5
+        ' OsLevel stays 5 unless OSFullName contains "Windows XP", which gives 1.
+        OsLevel = 5
 
         Dim DirPath As String
         Dim LogDate As Long
@@ -78,7 +78,7 @@ Public Class Sltmenu
 
         '// WMI (OS判別)
         If InStr(DirPath, "Windows XP") > 0 Then
-            OS_Level = 1
+            OsLevel = 1
         End If
 
         ' The first failing step skips everything after it, including the initial-setting branches
