@@ -907,7 +907,7 @@ zzz1:
 
                 KAK_P1(M) = (HONSUU(M) - ATASUU(M)) / 残本数          ' 批率を再計算
 
-                If KaKuse1 Then                                          ' 任意抽選以外なら
+                If KaKuse1 = False Then                                          ' 任意抽選以外なら
                     KAK_P2(M) = KAK_P1(M)    ' 確率が２は確率が１と同値
                 End If
 

@@ -106,7 +106,7 @@ Public Class S_tr5
                 KanSetD()     '複数抽選
             End If
             If OutOpx Then
-                MltUse = 0
+                OutOpx = False
                 TXmsg = TXmsg & "外部操作の設定は「しない」になります。"
                 KanSetF()     '外部操作
             End If

@@ -45,4 +45,14 @@ Module Dialogs
     Public Function ProgramDir() As String
         Return SLLOT6.My.Application.Info.DirectoryPath
     End Function
+
+    ''' <summary>The factory settings, written as the menu's first start writes them.</summary>
+    Public Sub FreshInstall()
+        Answering(Sub()
+                      KanInit()
+                      RndSetInit() : RndSetWrite()
+                      UsrRndInit() : UsrRndWrite()
+                      KanriDataInit()
+                  End Sub, "OK")
+    End Sub
 End Module
