@@ -1543,6 +1543,68 @@ WRITE_ERR:
 
     End Sub
 
+    ' The settings files that a settings file (.env) holds, in its order: the groups of KanSet1 to
+    ' KanSetH (KanSetC holds the .env names themselves), SKANRI.REC (KanriWrite) and the counts and
+    ' odds (RndSetWrite, UsrRndWrite).
+    Private ReadOnly EnvFiles As String() = {"KANKYOU1.REC", "KANKYOU2.REC", "KANKYOU3.REC", "KANKYOU4.REC", _
+        "KANKYOU5.REC", "KANKYOU6.REC", "KANKYOU7.REC", "KANKYOU8.REC", "KANKYOU9.REC", "KANKYOUA.REC", _
+        "KANKYOUB.REC", "KANKYOUD.REC", "KANKYOUF.REC", "KANKYOUG.REC", "KANKYOUH.REC", "SKANRI.REC", _
+        "KAKURND1.REC", "KAKURND2.REC"}
+
+    ''' <summary>
+    ''' Saves all settings to EnvFlnameW: each settings file as its writer wrote it, after a line with
+    ''' its name and line count.
+    ''' </summary>
+    Public Sub KanSetWrite()
+        Dim RtnCod As Short
+        Try
+            Dim Env As New List(Of String)
+            For Each RecName As String In EnvFiles
+                Dim Lines As String() = System.IO.File.ReadAllLines(My.Application.Info.DirectoryPath & "\" & RecName, System.Text.Encoding.Default)
+                Env.Add(RecName & "," & Lines.Length)
+                Env.AddRange(Lines)
+            Next
+            EnvWrite(EnvFlnameW, Env)
+        Catch ex As Exception
+            RtnCod = MsgBox("環境設定ファイルが保存できません!" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "ERR-環境設定")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Loads all settings from EnvFlnameR: writes every settings file again, then reads each group
+    ''' back into the globals with its own reader. A file that can't be read, or isn't a settings
+    ''' file, leaves the current settings as they were.
+    ''' </summary>
+    Public Sub KanSetRead()
+        Dim RtnCod As Short
+        Dim Blocks As New List(Of String())
+        Try
+            Dim Lines As String() = System.IO.File.ReadAllLines(EnvFlnameR, System.Text.Encoding.Default)
+            Dim Pos As Integer = 0
+            For Each RecName As String In EnvFiles
+                Dim Head As String() = Lines(Pos).Split(","c)
+                Dim Count As Integer = CInt(Head(1))
+                If Head(0) <> RecName Or Pos + Count >= Lines.Length Then Throw New System.IO.InvalidDataException(RecName)
+                Blocks.Add(Lines.Skip(Pos + 1).Take(Count).ToArray())
+                Pos = Pos + Count + 1
+            Next
+            For I As Integer = 0 To EnvFiles.Length - 1
+                EnvWrite(My.Application.Info.DirectoryPath & "\" & EnvFiles(I), Blocks(I))
+            Next
+        Catch ex As Exception
+            RtnCod = MsgBox("環境設定ファイルが読み込めません!" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "ERR-環境設定")
+            Exit Sub
+        End Try
+        KanRead1() : KanRead2() : KanRead3() : KanRead4() : KanRead5() : KanRead6() : KanRead7() : KanRead8()
+        KanRead9() : KanReadA() : KanReadB() : KanReadD() : KanReadF() : KanReadG() : KanReadH()
+        KanriRead() : RndSetRead() : UsrRndRead()
+    End Sub
+
+    ' Writes lines in the encoding of FileOpen, with no byte order mark that Input would read.
+    Private Sub EnvWrite(ByVal FlName As String, ByVal Lines As IEnumerable(Of String))
+        System.IO.File.WriteAllBytes(FlName, System.Text.Encoding.Default.GetBytes(String.Join(vbCrLf, Lines) & vbCrLf))
+    End Sub
+
     ''' <summary>
     ''' Writes 24 single fields, then the five captions, matching KanReadD.
     ''' </summary>

@@ -48,6 +48,7 @@ Module Dialogs
 
     ''' <summary>The factory settings, written as the menu's first start writes them.</summary>
     Public Sub FreshInstall()
+        DftFont = "MS UI Gothic"    ' as Main picks it
         Answering(Sub()
                       KanInit()
                       RndSetInit() : RndSetWrite()
