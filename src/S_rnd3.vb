@@ -472,7 +472,8 @@ L0: '2014/12/12
             KanriWrite()
         End If
 
-        Close()
+        ' Closed once the dialog's message loop runs: Mono raises Shown before it starts.
+        BeginInvoke(New MethodInvoker(AddressOf Close))
 
     End Sub
 

@@ -1289,13 +1289,14 @@ ErrMsg:
     Private Sub MainRoll()
 
         ' Repeats spins until RollOk or FcEnd is set. DoEvents lets Escape be handled between
-        ' spins.
+        ' spins; it comes after the checks, since once DRM_Stop has closed the form, Mono's
+        ' DoEvents would take the message that ends the dialog.
         Do While True
             BOTHYO("加速")
             DRM_Start()     'ドラムSTART()
-            Application.DoEvents()
             If RollOk = True Then Exit Do
             If FcEnd = True Then Exit Do
+            Application.DoEvents()
         Loop
 
     End Sub
