@@ -82,10 +82,9 @@ Partial Class S_rnd4
         '
         Me.NUM1.Location = New System.Drawing.Point(160, 20)
         Me.NUM1.Name = "NUM1"
-        Me.NUM1.Size = New System.Drawing.Size(60, 19)
+        Me.NUM1.Size = New System.Drawing.Size(60, 22)
         Me.NUM1.TabIndex = 1
         Me.NUM1.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
-        Me.NUM1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'LBN2
         '
@@ -99,10 +98,9 @@ Partial Class S_rnd4
         '
         Me.NUM2.Location = New System.Drawing.Point(160, 50)
         Me.NUM2.Name = "NUM2"
-        Me.NUM2.Size = New System.Drawing.Size(60, 19)
+        Me.NUM2.Size = New System.Drawing.Size(60, 22)
         Me.NUM2.TabIndex = 3
         Me.NUM2.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
-        Me.NUM2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'LBN3
         '
@@ -116,10 +114,9 @@ Partial Class S_rnd4
         '
         Me.NUM3.Location = New System.Drawing.Point(160, 80)
         Me.NUM3.Name = "NUM3"
-        Me.NUM3.Size = New System.Drawing.Size(60, 19)
+        Me.NUM3.Size = New System.Drawing.Size(60, 22)
         Me.NUM3.TabIndex = 5
         Me.NUM3.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
-        Me.NUM3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'LBN4
         '
@@ -133,10 +130,9 @@ Partial Class S_rnd4
         '
         Me.NUM4.Location = New System.Drawing.Point(160, 110)
         Me.NUM4.Name = "NUM4"
-        Me.NUM4.Size = New System.Drawing.Size(60, 19)
+        Me.NUM4.Size = New System.Drawing.Size(60, 22)
         Me.NUM4.TabIndex = 7
         Me.NUM4.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
-        Me.NUM4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'LBN5
         '
@@ -150,10 +146,9 @@ Partial Class S_rnd4
         '
         Me.NUM5.Location = New System.Drawing.Point(160, 140)
         Me.NUM5.Name = "NUM5"
-        Me.NUM5.Size = New System.Drawing.Size(60, 19)
+        Me.NUM5.Size = New System.Drawing.Size(60, 22)
         Me.NUM5.TabIndex = 9
         Me.NUM5.Maximum = New Decimal(New Integer() {100, 0, 0, 0})
-        Me.NUM5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'LBN6
         '
@@ -167,10 +162,9 @@ Partial Class S_rnd4
         '
         Me.NUM6.Location = New System.Drawing.Point(160, 170)
         Me.NUM6.Name = "NUM6"
-        Me.NUM6.Size = New System.Drawing.Size(60, 19)
+        Me.NUM6.Size = New System.Drawing.Size(60, 22)
         Me.NUM6.TabIndex = 11
         Me.NUM6.Maximum = New Decimal(New Integer() {100, 0, 0, 0})
-        Me.NUM6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'CK1
         '

@@ -1,0 +1,70 @@
+Public Class MenuTests
+    <Fact>
+    Public Sub FirstStartWritesTheSettingsAndTheDrumStrip()
+        FreshInstall()
+        InitPlay = True : 初回登録 = True : KanriWrite()
+        File.Delete(Path.Combine(ProgramDir(), "drmwork.bmp"))
+        File.Delete(Path.Combine(ProgramDir(), "KANKYOU9.REC"))
+        Dim menu As New Sltmenu()
+        Dim boxes = Answering(Sub() menu.Show(), "OK")
+        Assert.DoesNotContain(boxes, Function(c) c.StartsWith("LOAD ERR"))
+        Assert.True(File.Exists(Path.Combine(ProgramDir(), "drmwork.bmp")))
+        Assert.True(File.Exists(Path.Combine(ProgramDir(), "KANKYOU9.REC")))
+        InitPlay = True : 初回登録 = True
+        KanriRead()
+        Assert.False(InitPlay)
+        Assert.False(初回登録)
+        menu.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MotionDialogSavesWhatItsControlsHold()
+        FreshInstall()
+        Dim form As New S_rnd4()
+        Answering(Sub() form.Show(), "OK")
+        form.NUM1.Value = 12
+        form.NUM6.Value = 80
+        form.CK4.Checked = True
+        form.OPS2.Checked = True
+        form.OPL1.Checked = True
+        Answering(Sub() form.CmdUpd.PerformClick(), "Yes", "OK")
+        停止時間 = 0 : リーチ確率 = 0 : アタリ表示 = False : StopHow = 0 : StartLock = 0
+        KanRead1()
+        Assert.Equal(12, 停止時間)
+        Assert.Equal(80, リーチ確率)
+        Assert.True(アタリ表示)
+        Assert.Equal(2, StopHow)
+        Assert.Equal(1S, StartLock)
+    End Sub
+
+    <Fact>
+    Public Sub CountDialogSavesCountsAndRecomputesTheOdds()
+        FreshInstall()
+        Dim form As New S_rnd1()
+        Answering(Sub() form.Show(), "OK")
+        form.TxtS0.Text = "2"
+        form.TOTAL.Text = "200"
+        Answering(Sub() form.CmdUpd.PerformClick(), "Yes", "OK")
+        RndSetRead()
+        Assert.Equal(2L, HONSUU(0))
+        Assert.Equal(200L, ZENSUU)
+        Assert.Equal(200L - 39L, KAK_OUT1)
+        Assert.Equal(0.01F, KAK_P1(0), 5)
+        Assert.Equal(1.0F - 39.0F / 200.0F, KAK_OUT3, 5)
+        UsrRndRead()
+        Assert.Equal(0.01F, KAK_P2(0), 5)
+    End Sub
+
+    <Fact>
+    Public Sub CountDialogRefusesATotalBelowTheCounts()
+        FreshInstall()
+        Dim form As New S_rnd1()
+        Answering(Sub() form.Show(), "OK")
+        form.TOTAL.Text = "37"
+        Dim boxes = Answering(Sub() form.CmdUpd.PerformClick(), "Yes", "OK")
+        Assert.Equal(2, boxes.Count)
+        RndSetRead()
+        Assert.Equal(100L, ZENSUU)
+        form.Close()
+    End Sub
+End Class
