@@ -178,7 +178,7 @@ Module A_start
             End Try
 
             Dim mainForm As Sltmain
-            mainForm = New Sltmain
+            mainForm = Sltmain      ' the default instance, which the result screens size themselves from
             mainForm.ShowDialog()
 
         Else

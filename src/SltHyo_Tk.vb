@@ -70,4 +70,8 @@ Public Class SltHyo_Tk
     Private Sub SltHyoTk_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         Me.Close()
     End Sub
+    ' External operation: the waiting screen closes once the external side has taken the result.
+    Private Sub OutTmrTK_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles OutTmrTK.Tick
+        If Sltmain.OutAnswered() Then Me.Close()
+    End Sub
 End Class
