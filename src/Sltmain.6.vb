@@ -118,6 +118,8 @@ Partial Public Class Sltmain
             OutReady = False
             If TkGamUse = True Then WaitTmr.Enabled = True
             If OutOpx = True Then OutTmr.Enabled = True
+            G_SndCutLV = SndCutLV
+            If StopHow = 2 Then SndTmr.Enabled = True
 
         Catch e1 As Exception
             MsgBox(e1.Message, vbExclamation + vbOKOnly, Title:="LOAD ERR")
@@ -584,6 +586,7 @@ DRMLIM:
         WakuTmr.Enabled = False
         TMR_BK3.Enabled = False
         SndTmr.Enabled = False
+        If TstFlg = True Then EndRec()
         For j As Integer = 0 To 2
             If DRMG(j) IsNot Nothing Then DRMG(j).Image = Nothing
         Next
@@ -684,5 +687,82 @@ DRMLIM:
         OutReady = True
         If DRMACT = False Then BOTHYO("スタート")
     End Sub
+
+    ''' <summary>
+    ''' Microphone stop (StopHow 2), after S_rnd7's test: while the drums spin with the stop button
+    ''' showing, each run of 10 ticks records one second to WaveFLnam; a level past SndGoLV acts as
+    ''' the stop press, else it records again.
+    ''' </summary>
+    Private Sub SndTmr_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SndTmr.Tick
+        ' A tick that arrives while the previous one still runs is dropped.
+        If TstDo = True Then Exit Sub
+        TstDo = True
+        If MkuActive = True And DRMACT = True And BotNow = ストップ文字 Then
+            If TstFlg = False Then
+                StartRec()
+                TmCnt = 0
+            End If
+            TmCnt = TmCnt + 1
+            ' The default Interval of 100 ms makes 10 ticks the 1000 ms of the recording.
+            If TmCnt >= 10 Then
+                EndRec()
+                If VoiceAnz() > SndGoLV Then STOP_PRESS()
+            End If
+        ElseIf TstFlg = True Then
+            EndRec()
+        End If
+        TstDo = False
+    End Sub
+
+    Private Sub StartRec()
+        Dim cbytespersec As Integer = _BitperSample * _Channels * _SampleRate / 8
+        Dim calignment As Integer = _BitperSample * _Channels / 8
+        mciSendString("open new type waveaudio alias file", "", 0, 0)
+        mciSendString("set file time format milliseconds channels " & _Channels & " samplespersec " & _SampleRate & _
+                      " bytespersec " & cbytespersec & " alignment " & calignment & " bitspersample " & _BitperSample, "", 0, 0)
+        mciSendString("record file from 0 to 1000 overwrite", "", 0, 0)
+        TstFlg = True
+        If VoiceHyo = True Then SndLLL.BackColor = Color.Red
+    End Sub
+
+    ''' <summary>Stops the recording, saves it to WaveFLnam and frees the alias.</summary>
+    Private Sub EndRec()
+        mciSendString("stop file", "", 0, 0)
+        mciSendString("save file " & Chr(34) & WaveFLnam & Chr(34), "", 0, 0)
+        mciSendString("close file", "", 0, 0)
+        TstFlg = False
+        If VoiceHyo = True Then SndLLL.BackColor = Color.Blue
+    End Sub
+
+    ''' <summary>
+    ''' The level of the recording, as S_rnd7 measures it: the sum of the deviations from 128 that
+    ''' pass 128 × SndCutLV / 100, over the samples after the header (at most 6400). VoiceHyo
+    ''' shows it on the monitor controls.
+    ''' </summary>
+    Private Function VoiceAnz() As Long
+        Dim buff() As Byte
+        Dim I As Integer
+        Dim GG1, MAX1 As Long
+        Dim LMT1 As Integer = Int(128 * G_SndCutLV / 100)
+        Try
+            buff = System.IO.File.ReadAllBytes(WaveFLnam)
+        Catch ex As Exception
+            Return 0
+        End Try
+        If buff.Length - 1 < 6445 Then DDMAX = buff.Length - 1 Else DDMAX = 6445
+        For I = 46 To DDMAX
+            DDV(I - 45) = buff(I)
+            GG1 = Math.Abs(buff(I) - 128)
+            If GG1 > LMT1 Then MAX1 = MAX1 + GG1
+        Next
+        If VoiceHyo = True Then
+            SndLLL.Visible = True
+            DMLB1.Visible = True
+            DMLB2.Visible = True
+            DMLB1.Text = Format(MAX1, "0")
+            DMLB2.Text = If(MAX1 > SndGoLV, "ＧＯ！", "***")
+        End If
+        Return MAX1
+    End Function
 
 End Class

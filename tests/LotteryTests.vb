@@ -2,7 +2,7 @@ Imports System.Reflection
 
 Public Class LotteryTests
     ''' <summary>Factory settings, a drum strip, and quick spins without reach or sound.</summary>
-    Private Shared Sub QuickGame()
+    Friend Shared Sub QuickGame()
         FreshInstall()
         Using strip As New Bitmap(60, 60 * 9)
             strip.Save(Path.Combine(ProgramDir(), "drmwork.bmp"), Imaging.ImageFormat.Bmp)
@@ -12,7 +12,7 @@ Public Class LotteryTests
         DrmSizeA = False : DrmSizeValue = 60 : KanSetG()
     End Sub
 
-    Private Shared Sub Press(ByVal form As Sltmain, ByVal k As Keys)
+    Friend Shared Sub Press(ByVal form As Sltmain, ByVal k As Keys)
         GetType(Sltmain).GetMethod("Sltmain_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, New KeyEventArgs(k)})
     End Sub
 
@@ -57,5 +57,40 @@ Public Class LotteryTests
         Assert.True(form.IsDisposed)
         RndSetRead()
         Assert.Equal(ZENSUU, KAK_OUT2)
+    End Sub
+End Class
+
+Public Class MicrophoneTests
+    ''' <summary>An 8-bit 8000 Hz mono WAV of one second, every sample the given value.</summary>
+    Private Shared Function Wav(ByVal name As String, ByVal sample As Byte) As String
+        Dim path As String = IO.Path.Combine(ProgramDir(), name)
+        Using w As New BinaryWriter(File.Create(path))
+            w.Write(Text.Encoding.ASCII.GetBytes("RIFF")) : w.Write(36 + 8000) : w.Write(Text.Encoding.ASCII.GetBytes("WAVEfmt "))
+            w.Write(16) : w.Write(CShort(1)) : w.Write(CShort(1)) : w.Write(8000) : w.Write(8000) : w.Write(CShort(1)) : w.Write(CShort(8))
+            w.Write(Text.Encoding.ASCII.GetBytes("data")) : w.Write(8000) : w.Write(Enumerable.Repeat(sample, 8000).ToArray())
+        End Using
+        Return path
+    End Function
+
+    ''' <summary>Seconds that one draw takes with StopHow 2, the microphone hearing the given WAV.</summary>
+    Private Shared Function DrawSeconds(ByVal micWav As String, ByVal stopSeconds As Integer) As Double
+        LotteryTests.QuickGame()
+        StopHow = 2 : 停止時間 = stopSeconds : KanSet1()
+        SndGoLV = 10000 : SndCutLV = 20 : VoiceHyo = True : KanSetB()
+        Environment.SetEnvironmentVariable("SLLOT_MIC_WAV", micWav)
+        Dim form As Sltmain = SLLOT6.My.MyProject.Forms.Sltmain
+        Answering(Sub() form.Show(), "OK")
+        Dim clock = Stopwatch.StartNew()
+        Answering(Sub() LotteryTests.Press(form, Keys.Enter), "OK")
+        clock.Stop()
+        form.Close()
+        Environment.SetEnvironmentVariable("SLLOT_MIC_WAV", Nothing)
+        Return clock.Elapsed.TotalSeconds
+    End Function
+
+    <Fact>
+    Public Sub ALoudVoiceStopsTheSpinAndSilenceDoesNot()
+        Assert.InRange(DrawSeconds(Wav("loud.wav", 250), 30), 0, 15)
+        Assert.InRange(DrawSeconds(Wav("silent.wav", 128), 4), 4, 60)
     End Sub
 End Class
