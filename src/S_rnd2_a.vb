@@ -2,8 +2,17 @@
 ''' 確率調整 時間帯 (SpKakType 1): table 2 (KAK_P3, caps ATA_P3, KaKuse2, STime1 to ETime1) and table 3
 ''' (KAK_P4, ATA_P4, KaKuse3, STime2 to ETime2). A table is used while its flag is on and the clock is
 ''' inside its window; a cap at or below a prize's wins so far switches that prize off in the table.
+''' S_rnd2_b inherits it for the draw-number tables and overrides the Overridable members.
 ''' </summary>
 Public Class S_rnd2_a
+
+    ' The two tables' odds and caps: the globals' own arrays, so setting an element sets the global.
+    Protected Overridable Function TabP() As Single()()
+        Return New Single()() {KAK_P3, KAK_P4}
+    End Function
+    Protected Overridable Function TabA() As Long()()
+        Return New Long()() {ATA_P3, ATA_P4}
+    End Function
 
     Private PreDat As String
     Private Ttts(15) As TextBox     '本数
@@ -65,17 +74,12 @@ Public Class S_rnd2_a
             Ttts(I).Text = Format(HONSUU(I), "#")
             Ttta(I).Text = Format(ATASUU(I), "#")
             Tttk(I).Text = Format(KAK_P1(I), "0.00000;#;#")
-            TxtP(0, I).Text = Format(KAK_P3(I), "0.00000;#;#")
-            TxtC(0, I).Text = Format(ATA_P3(I), "0")
-            TxtP(1, I).Text = Format(KAK_P4(I), "0.00000;#;#")
-            TxtC(1, I).Text = Format(ATA_P4(I), "0")
+            TxtP(0, I).Text = Format(TabP()(0)(I), "0.00000;#;#")
+            TxtC(0, I).Text = Format(TabA()(0)(I), "0")
+            TxtP(1, I).Text = Format(TabP()(1)(I), "0.00000;#;#")
+            TxtC(1, I).Text = Format(TabA()(1)(I), "0")
         Next
-        CK1.Checked = KaKuse2
-        CK2.Checked = KaKuse3
-        TxtST1.Text = Format(STime1, "HH:mm:ss")
-        TxtET1.Text = Format(ETime1, "HH:mm:ss")
-        TxtST2.Text = Format(STime2, "HH:mm:ss")
-        TxtET2.Text = Format(ETime2, "HH:mm:ss")
+        Call DL_WINDOW()
         Call KEISAN()
     End Sub
 
@@ -142,31 +146,15 @@ Public Class S_rnd2_a
                 Exit Sub
             End If
         Next
-        ' Times that CDate reads, each start before its end, window 2 after window 1.
-        If Not (IsDate(TxtST1.Text) And IsDate(TxtET1.Text) And IsDate(TxtST2.Text) And IsDate(TxtET2.Text)) Then
-            MsgBox("時刻は 時:分:秒 で入力してください！", MsgBoxStyle.Exclamation, "制限")
-            Exit Sub
-        End If
-        If (CK1.Checked And CDate(TxtST1.Text) >= CDate(TxtET1.Text)) Or (CK2.Checked And CDate(TxtST2.Text) >= CDate(TxtET2.Text)) _
-            Or (CK1.Checked And CK2.Checked And CDate(TxtST2.Text) <= CDate(TxtET1.Text)) Then
-            MsgBox("開始は終了より前に、任意２は任意１の後にしてください！", MsgBoxStyle.Exclamation, "制限")
-            Exit Sub
-        End If
+        If WindowsOK() = False Then Exit Sub
         For I = 0 To 15
-            KAK_P3(I) = Val(TxtP(0, I).Text)
-            ATA_P3(I) = Val(TxtC(0, I).Text)
-            KAK_P4(I) = Val(TxtP(1, I).Text)
-            ATA_P4(I) = Val(TxtC(1, I).Text)
+            TabP()(0)(I) = Val(TxtP(0, I).Text)
+            TabA()(0)(I) = Val(TxtC(0, I).Text)
+            TabP()(1)(I) = Val(TxtP(1, I).Text)
+            TabA()(1)(I) = Val(TxtC(1, I).Text)
         Next
         Call KEISAN()
-        KakDft2 = Val(TxtO1.Text)
-        KakDft3 = Val(TxtO2.Text)
-        KaKuse2 = CK1.Checked
-        KaKuse3 = CK2.Checked
-        STime1 = CDate(TxtST1.Text)
-        ETime1 = CDate(TxtET1.Text)
-        STime2 = CDate(TxtST2.Text)
-        ETime2 = CDate(TxtET2.Text)
+        Call UP_WINDOW()
         ' S_rnd2 saves KAKURND2 again on its own 登録, from these globals.
         Call UsrRndWrite()
         MsgBox("登録しました。", MsgBoxStyle.OkOnly)
@@ -175,6 +163,42 @@ Public Class S_rnd2_a
 ERR1:
         MsgBox("データが不正です。", MsgBoxStyle.Exclamation, "登録エラー")
         Me.Close()
+    End Sub
+
+    ''' <summary>The tables' flags and windows into the controls.</summary>
+    Protected Overridable Sub DL_WINDOW()
+        CK1.Checked = KaKuse2
+        CK2.Checked = KaKuse3
+        TxtST1.Text = Format(STime1, "HH:mm:ss")
+        TxtET1.Text = Format(ETime1, "HH:mm:ss")
+        TxtST2.Text = Format(STime2, "HH:mm:ss")
+        TxtET2.Text = Format(ETime2, "HH:mm:ss")
+    End Sub
+
+    ''' <summary>Times that CDate reads, each start before its end, window 2 after window 1.</summary>
+    Protected Overridable Function WindowsOK() As Boolean
+        If Not (IsDate(TxtST1.Text) And IsDate(TxtET1.Text) And IsDate(TxtST2.Text) And IsDate(TxtET2.Text)) Then
+            MsgBox("時刻は 時:分:秒 で入力してください！", MsgBoxStyle.Exclamation, "制限")
+            Return False
+        End If
+        If (CK1.Checked And CDate(TxtST1.Text) >= CDate(TxtET1.Text)) Or (CK2.Checked And CDate(TxtST2.Text) >= CDate(TxtET2.Text)) _
+            Or (CK1.Checked And CK2.Checked And CDate(TxtST2.Text) <= CDate(TxtET1.Text)) Then
+            MsgBox("開始は終了より前に、任意２は任意１の後にしてください！", MsgBoxStyle.Exclamation, "制限")
+            Return False
+        End If
+        Return True
+    End Function
+
+    ''' <summary>The miss odds, flags and windows from the controls into the globals.</summary>
+    Protected Overridable Sub UP_WINDOW()
+        KakDft2 = Val(TxtO1.Text)
+        KakDft3 = Val(TxtO2.Text)
+        KaKuse2 = CK1.Checked
+        KaKuse3 = CK2.Checked
+        STime1 = CDate(TxtST1.Text)
+        ETime1 = CDate(TxtET1.Text)
+        STime2 = CDate(TxtST2.Text)
+        ETime2 = CDate(TxtET2.Text)
     End Sub
 
 End Class
