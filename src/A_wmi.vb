@@ -11,35 +11,33 @@ Module A_wmi
     ''' leaves its fields empty.
     ''' </summary>
     Public Sub Get_WMI()
+        Dim mo As ManagementObject
         WinKey = "" : WinPid = "" : WinVer = "" : WinPro = "" : CmpBios = "" : InstDate = "" : WinDrvSpc = 0
-        Try
-            For Each mo As ManagementObject In New ManagementObjectSearcher("SELECT SerialNumber, Version, Caption, InstallDate FROM Win32_OperatingSystem").Get()
-                WinPid = CStr(mo("SerialNumber"))
-                WinVer = CStr(mo("Version"))
-                WinPro = CStr(mo("Caption"))
-                InstDate = CStr(mo("InstallDate"))
-            Next
-        Catch ex As Exception
-        End Try
-        Try
-            For Each mo As ManagementObject In New ManagementObjectSearcher("SELECT OA3xOriginalProductKey FROM SoftwareLicensingService").Get()
-                WinKey = CStr(mo("OA3xOriginalProductKey"))
-            Next
-        Catch ex As Exception
-        End Try
-        Try
-            For Each mo As ManagementObject In New ManagementObjectSearcher("SELECT SerialNumber FROM Win32_BIOS").Get()
-                CmpBios = CStr(mo("SerialNumber"))
-            Next
-        Catch ex As Exception
-        End Try
-        Try
-            For Each mo As ManagementObject In New ManagementObjectSearcher("SELECT Size FROM Win32_LogicalDisk WHERE DeviceID = 'C:'").Get()
-                WinDrvSpc = CDec(mo("Size"))
-            Next
-        Catch ex As Exception
-        End Try
+        mo = WmiFirst("SELECT SerialNumber, Version, Caption, InstallDate FROM Win32_OperatingSystem")
+        If mo IsNot Nothing Then
+            WinPid = CStr(mo("SerialNumber"))
+            WinVer = CStr(mo("Version"))
+            WinPro = CStr(mo("Caption"))
+            InstDate = CStr(mo("InstallDate"))
+        End If
+        mo = WmiFirst("SELECT OA3xOriginalProductKey FROM SoftwareLicensingService")
+        If mo IsNot Nothing Then WinKey = CStr(mo("OA3xOriginalProductKey"))
+        mo = WmiFirst("SELECT SerialNumber FROM Win32_BIOS")
+        If mo IsNot Nothing Then CmpBios = CStr(mo("SerialNumber"))
+        mo = WmiFirst("SELECT Size FROM Win32_LogicalDisk WHERE DeviceID = 'C:'")
+        If mo IsNot Nothing Then WinDrvSpc = CDec(mo("Size"))
     End Sub
+
+    ''' <summary>The first answer of a WMI query, or Nothing where WMI can't answer it.</summary>
+    Private Function WmiFirst(ByVal Query As String) As ManagementObject
+        Try
+            For Each mo As ManagementObject In New ManagementObjectSearcher(Query).Get()
+                Return mo
+            Next
+        Catch ex As Exception
+        End Try
+        Return Nothing
+    End Function
 
     ''' <summary>
     ''' Makes DemID, the identification code that S_id shows, from the machine fields: the same on
