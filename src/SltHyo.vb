@@ -368,7 +368,7 @@ Public Class SltHyo
                 End If
             End If
         End If
-        If e.Button = Windows.Forms.MouseButtons.Right And StBack = 1 Then
+        If e.Button = Windows.Forms.MouseButtons.Right And StBack = 0 Then
             If MltGoSuu >= 2 Then   '2024.8.4
                 SltHyo_mlt.ShowDialog()
                 Exit Sub

@@ -498,14 +498,17 @@ DRMLIM:
         End If
 
         DRM_Stop()
+        ' The stock is spent: the start button comes back in place of the stock label.
+        If BOT2.Visible Then BOT2.Visible = False : BOT1.Visible = (ストップ使用 = True And BackBtHyo = True)
 
         ' Escape during the spin sets FcEnd; the screen closes once the spin has unwound.
         If FcEnd = True Then Me.Close()
     End Sub
 
     ''' <summary>
-    ''' Idle: Enter starts, Escape closes, Space shows the prize counts. Spinning: Enter is the stop
-    ''' press, one drum at a time with StopHow 1, and Escape asks before ending the spin.
+    ''' Idle: Enter starts, Escape closes, Space shows the prize counts, → adds a stock with MltKey
+    ''' 2. Spinning: Enter is the stop press, one drum at a time with StopHow 1, and Escape asks
+    ''' before ending the spin.
     ''' </summary>
     Private Sub Sltmain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim RES As Long
@@ -514,6 +517,10 @@ DRMLIM:
             If e.KeyCode = Keys.Enter Then DRM_Start()
             If e.KeyCode = Keys.Escape Then Me.Close()
             If e.KeyCode = Keys.Space And 本数表示 = True Then Ata_hyo.ShowDialog()
+            If e.KeyCode = Keys.Right And MltUse >= 1 And MltKey = 2 Then
+                If MltGoSuu < MltMax Then MltGoSuu = MltGoSuu + 1
+                LBSTOCKHYO(MltGoSuu)
+            End If
             Exit Sub
         End If
 

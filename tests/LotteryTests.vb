@@ -58,6 +58,40 @@ Public Class LotteryTests
         RndSetRead()
         Assert.Equal(ZENSUU, KAK_OUT2)
     End Sub
+
+    ''' <summary>Multi-draw one by one (個別), stocked by the right button (MltKey 0) or the → key (MltKey 2), up to 3 tickets.</summary>
+    Private Shared Function MultiDrawGame(ByVal key As Short) As Sltmain
+        QuickGame()
+        MltUse = 2 : MltMax = 3 : MltKey = key : KanSetD()
+        Dim form As Sltmain = SLLOT6.My.MyProject.Forms.Sltmain
+        Answering(Sub() form.Show(), "OK")
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub TheStockLabelGoesOnceTheStockIsDrawn()
+        Dim form As Sltmain = MultiDrawGame(0)
+        Dim down = GetType(Sltmain).GetMethod("Sltmain_MouseDown", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For i As Integer = 1 To 2
+            down.Invoke(form, {form, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)})
+        Next
+        Assert.True(form.BOT2.Visible)
+        Answering(Sub() Press(form, Keys.Enter), "OK")
+        RndSetRead()
+        Assert.Equal(97L, 残本数)
+        Assert.False(form.BOT2.Visible)
+        Assert.Equal(ストップ使用 And BackBtHyo, form.BOT1.Visible)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TheRightArrowKeyAddsAStock()
+        Dim form As Sltmain = MultiDrawGame(2)
+        Press(form, Keys.Right) : Press(form, Keys.Right) : Press(form, Keys.Right)
+        Assert.Equal("３回分の抽選", form.BOT2.Text)
+        Assert.Equal(3, MltGoSuu)
+        form.Close()
+    End Sub
 End Class
 
 Public Class MicrophoneTests
