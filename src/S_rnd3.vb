@@ -472,8 +472,10 @@ L0: '2014/12/12
             KanriWrite()
         End If
 
-        ' Closed once the dialog's message loop runs: Mono raises Shown before it starts.
-        BeginInvoke(New MethodInvoker(AddressOf Close))
+        ' Closed once the dialog's message loop runs: Mono raises Shown before it starts. The
+        ' DialogResult closes it even while another modal form is still the active window, where
+        ' Mono ignores Close.
+        BeginInvoke(New MethodInvoker(Sub() DialogResult = DialogResult.Cancel))
 
     End Sub
 

@@ -122,9 +122,10 @@ Public Class S_tr2
 
                 If wNM <> vbYes Then
 
-                    ' Set before Close so FormClosing leaves the file and settings alone.
+                    ' Set before the close so FormClosing leaves the file and settings alone. The close
+                    ' waits for the dialog's message loop: Mono raises Load before it starts.
                     DataHozi = True
-                    Close()
+                    BeginInvoke(New MethodInvoker(Sub() DialogResult = DialogResult.Cancel))
 
                 End If
 

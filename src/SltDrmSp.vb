@@ -101,9 +101,9 @@ Public Class SltDrmSp
             Else
                 ERR_win = MsgBox("自動設定を中止します！", MsgBoxStyle.Information, "中断")
             End If
-            ' The spin loops check FcEnd on every tick and return. DRM_Stop then skips saving.
+            ' The spin loops check FcEnd on every tick and return. DRM_Stop then skips saving,
+            ' and DRM_Start closes the form.
             FcEnd = True
-            Me.Close()
         Else
             Exit Sub
         End If

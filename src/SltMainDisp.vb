@@ -259,13 +259,13 @@ Public Class SltMainDisp
             Exit Sub
         End If
 
-        ' Escape during a spin asks first. FcEnd makes every spin loop leave on its next step.
+        ' Escape during a spin asks first. FcEnd makes every spin loop leave on its next step,
+        ' and DRM_Start closes the screen once the spin has returned.
         If e.KeyCode = Keys.Escape Then                  'エスケープの場合
             RES = MsgBox("強制終了しますか？", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "確認")
 
             If RES = vbYes Then
                 FcEnd = True
-                Me.Close()
             End If
         End If
 

@@ -41,6 +41,24 @@ Module Dialogs
         Return seen
     End Function
 
+    ''' <summary>Runs the form's own KeyDown handler, as a key pressed on the form does.</summary>
+    Public Sub Press(ByVal form As Form, ByVal k As Keys)
+        form.GetType().GetMethod(form.GetType().Name & "_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, New KeyEventArgs(k)})
+    End Sub
+
+    ''' <summary>
+    ''' Press from the form's message queue: Mono doesn't tick a timer again while its own Tick
+    ''' runs, so a spin or a message box started from onDialog would see no more ticks.
+    ''' </summary>
+    Public Sub PressLater(ByVal form As Form, ByVal k As Keys)
+        form.BeginInvoke(New MethodInvoker(Sub() Press(form, k)))
+    End Sub
+
+    ''' <summary>True while the form's drums spin (its DRMACT).</summary>
+    Public Function Spinning(ByVal form As Form) As Boolean
+        Return CBool(form.GetType().GetField("DRMACT", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form))
+    End Function
+
     ''' <summary>The program's own folder, where it reads and writes its files.</summary>
     Public Function ProgramDir() As String
         Return SLLOT6.My.Application.Info.DirectoryPath

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class LotteryTests
     ''' <summary>Factory settings, a drum strip, and quick spins without reach or sound.</summary>
     Friend Shared Sub QuickGame()
@@ -10,10 +8,6 @@ Public Class LotteryTests
         停止時間 = 0 : リーチ確率 = 0 : 特殊リーチ = 0 : アタリ静止時間 = 0 : ハズレ静止時間 = 0 : 音使用 = False
         KanSet1()
         DrmSizeA = False : DrmSizeValue = 60 : KanSetG()
-    End Sub
-
-    Friend Shared Sub Press(ByVal form As Sltmain, ByVal k As Keys)
-        GetType(Sltmain).GetMethod("Sltmain_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, New KeyEventArgs(k)})
     End Sub
 
     <Fact>
@@ -92,6 +86,24 @@ Public Class LotteryTests
         Assert.Equal(3, MltGoSuu)
         form.Close()
     End Sub
+
+    <Fact>
+    Public Sub EscapeDuringADisplaySpinClosesTheScreen()
+        QuickGame()
+        停止時間 = 30 : KanSet1()
+        SgFlName = Path.Combine(ProgramDir(), "display.csv") : DisPlayMode = 1 : KanriWrite()
+        File.WriteAllText(SgFlName, "1,2,3,0,2" & vbCrLf & "2,2,2,0,1" & vbCrLf)
+        Dim form As SltMainDisp = SLLOT6.My.MyProject.Forms.SltMainDisp
+        Dim started, escaped As Boolean
+        Dim boxes = Driving(Sub() form.ShowDialog(),
+                            Function(f)
+                                If Not started Then started = True : PressLater(form, Keys.Enter)
+                                If Spinning(form) And Not escaped Then escaped = True : PressLater(form, Keys.Escape)
+                                Return escaped
+                            End Function, "Yes", "OK")
+        Assert.Equal({"確認"}, boxes)
+        Assert.True(form.IsDisposed)
+    End Sub
 End Class
 
 Public Class MicrophoneTests
@@ -115,7 +127,7 @@ Public Class MicrophoneTests
         Dim form As Sltmain = SLLOT6.My.MyProject.Forms.Sltmain
         Answering(Sub() form.Show(), "OK")
         Dim clock = Stopwatch.StartNew()
-        Answering(Sub() LotteryTests.Press(form, Keys.Enter), "OK")
+        Answering(Sub() Press(form, Keys.Enter), "OK")
         clock.Stop()
         form.Close()
         Environment.SetEnvironmentVariable("SLLOT_MIC_WAV", Nothing)

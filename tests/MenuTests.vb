@@ -38,6 +38,24 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub EscapeDuringTheSpeedTestGoesBackToTheSpeedDialog()
+        LotteryTests.QuickGame()
+        Dim form As New S_spa()
+        Answering(Sub() form.Show(), "OK")
+        Dim test As SltDrmSp = Nothing
+        Dim boxes = Driving(Sub() form.CmdTst.PerformClick(),
+                            Function(f)
+                                test = TryCast(f, SltDrmSp)
+                                If test Is Nothing OrElse Not Spinning(test) Then Return False
+                                PressLater(test, Keys.Escape)
+                                Return True
+                            End Function, "OK")
+        Assert.Equal({"中断"}, boxes)
+        Assert.True(test.IsDisposed)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub CountDialogSavesCountsAndRecomputesTheOdds()
         FreshInstall()
         Dim form As New S_rnd1()

@@ -24,6 +24,18 @@ Public Class ToolTests
     End Sub
 
     <Fact>
+    Public Sub DecliningTheSimulationAfterADrawKeepsTheCounts()
+        FreshInstall()
+        残本数 = ZENSUU - 1 : KAK_OUT2 = 1 : RndSetWrite()
+        Dim counts As Byte() = File.ReadAllBytes(Path.Combine(ProgramDir(), "KAKURND1.REC"))
+        Dim form As SLLOT6.S_tr2 = SLLOT6.My.MyProject.Forms.S_tr2
+        Dim boxes = Answering(Sub() form.ShowDialog(), "No")
+        Assert.Equal(1, boxes.Count)
+        Assert.True(form.IsDisposed)
+        Assert.Equal(counts, File.ReadAllBytes(Path.Combine(ProgramDir(), "KAKURND1.REC")))
+    End Sub
+
+    <Fact>
     Public Sub ChoosingADisplayModeSavesExternalOperationOff()
         FreshInstall()
         OutOpx = True : KanSetF()
