@@ -139,7 +139,7 @@ Partial Class S_sp6
         'Picx8
         '
         Me.Picx8.BackColor = System.Drawing.Color.Black
-        Me.Picx8.Location = New System.Drawing.Point(256, 145)
+        Me.Picx8.Location = New System.Drawing.Point(256, 184)
         Me.Picx8.Name = "Picx8"
         Me.Picx8.Size = New System.Drawing.Size(32, 27)
         Me.Picx8.TabIndex = 43
@@ -149,7 +149,7 @@ Partial Class S_sp6
         'Picx6
         '
         Me.Picx6.BackColor = System.Drawing.Color.Black
-        Me.Picx6.Location = New System.Drawing.Point(180, 145)
+        Me.Picx6.Location = New System.Drawing.Point(180, 184)
         Me.Picx6.Name = "Picx6"
         Me.Picx6.Size = New System.Drawing.Size(32, 27)
         Me.Picx6.TabIndex = 39
@@ -169,7 +169,7 @@ Partial Class S_sp6
         'Picx7
         '
         Me.Picx7.BackColor = System.Drawing.Color.Black
-        Me.Picx7.Location = New System.Drawing.Point(218, 145)
+        Me.Picx7.Location = New System.Drawing.Point(218, 184)
         Me.Picx7.Name = "Picx7"
         Me.Picx7.Size = New System.Drawing.Size(32, 27)
         Me.Picx7.TabIndex = 41
@@ -189,7 +189,7 @@ Partial Class S_sp6
         'Picx3
         '
         Me.Picx3.BackColor = System.Drawing.Color.Black
-        Me.Picx3.Location = New System.Drawing.Point(180, 184)
+        Me.Picx3.Location = New System.Drawing.Point(180, 145)
         Me.Picx3.Name = "Picx3"
         Me.Picx3.Size = New System.Drawing.Size(32, 27)
         Me.Picx3.TabIndex = 38
@@ -199,7 +199,7 @@ Partial Class S_sp6
         'Picx4
         '
         Me.Picx4.BackColor = System.Drawing.Color.Black
-        Me.Picx4.Location = New System.Drawing.Point(218, 184)
+        Me.Picx4.Location = New System.Drawing.Point(218, 145)
         Me.Picx4.Name = "Picx4"
         Me.Picx4.Size = New System.Drawing.Size(32, 27)
         Me.Picx4.TabIndex = 40
@@ -209,7 +209,7 @@ Partial Class S_sp6
         'Picx5
         '
         Me.Picx5.BackColor = System.Drawing.Color.Black
-        Me.Picx5.Location = New System.Drawing.Point(256, 184)
+        Me.Picx5.Location = New System.Drawing.Point(256, 145)
         Me.Picx5.Name = "Picx5"
         Me.Picx5.Size = New System.Drawing.Size(32, 27)
         Me.Picx5.TabIndex = 44

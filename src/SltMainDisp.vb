@@ -603,6 +603,8 @@ Public Class SltMainDisp
         Me.Height = GAM_H2       '新規
         Me.Width = GAM_W2        '新規
 
+        ' The form stands where it is placed here: Mono centres a CenterScreen form after Load.
+        Me.StartPosition = FormStartPosition.Manual
         If FormSizeA = False Then               'ディスプレイ画面の設定値が編集されていない場合
             Me.Top = FormPlaceY
             Me.Left = FormPlaceX

@@ -155,6 +155,8 @@ Partial Public Class Sltmain
         GamenHWChek()
         Me.Height = GAM_H2
         Me.Width = GAM_W2
+        ' The form stands where it is placed here: Mono centres a CenterScreen form after Load.
+        Me.StartPosition = FormStartPosition.Manual
         If FormSizeA = False Then
             Me.Top = FormPlaceY
             Me.Left = FormPlaceX
