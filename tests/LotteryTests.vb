@@ -35,7 +35,9 @@ Public Class LotteryTests
         FileClose(9)
         Assert.Equal("1", rec.DOR1)
         Assert.Equal("000001", rec.DORA)
-        Assert.Equal(If(KAK_OUT2 = 1, "18", rec.DOR3), rec.DOR8)
+        ' A miss whose first two drums agree below ReachCut was a reach: 17, else 18.
+        Dim reach As Boolean = rec.DOR3 = rec.DOR4 And CInt(rec.DOR3) < ReachCut
+        Assert.Equal(If(KAK_OUT2 = 1, If(reach, "17", "18"), rec.DOR3), rec.DOR8)
         Assert.False(form.OutAnswered())
         form.Close()
     End Sub
