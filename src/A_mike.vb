@@ -1,7 +1,7 @@
 Module A_mike
     Public Declare Function mciGetErrorString Lib "winmm.dll" Alias "mciGetErrorStringA" (ByVal dwError As Long, ByVal lpstrBuffer As String, ByVal uLength As Long) As Long
-    Public Declare Function CopyFile Lib "kernel32" Alias "CopyFileA" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String, ByVal bFailIfExists As Long) As Long
-    Public Declare Function GetUserName Lib "advapi32.dll" Alias "GetUserNameA" (ByVal lpBuffer As String, ByVal nSize As Long) As Long
+    Public Declare Function CopyFile Lib "kernel32" Alias "CopyFileA" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String, ByVal bFailIfExists As Integer) As Integer
+    Public Declare Function GetUserName Lib "advapi32.dll" Alias "GetUserNameA" (ByVal lpBuffer As String, ByRef nSize As Integer) As Long
  
  #Region "定数"
     ''' <summary>
@@ -22,7 +22,7 @@ Module A_mike
         Dim UName As String
         UName = Space$(255)
         GetUserName(UName, Len(UName))
-        UserName = Left$(UName, InStr(1, UName, vbNullChar) - 1)
+        UserName = Left$(UName, Math.Max(InStr(1, UName, vbNullChar) - 1, 0))
     End Function
 #End Region
 ''' <summary>
