@@ -95,9 +95,9 @@ Module A_start
         ' lands in LoadPara(2), which the "/9" check reads.
         C1 = 0
         For Each strTemp As String In CommandLineArgs
+            If C1 >= 10 Then Exit For
             C1 = C1 + 1
             LoadPara(C1) = strTemp
-            If C1 > 10 Then Exit For
         Next strTemp
 
         ' Count of stored entries, including the program path.
