@@ -113,7 +113,6 @@ CLR_ERR:
         FileOpen(ff, LogFlName, OpenMode.Output)
         FileClose(ff)
 
-        File.Delete(ff)
         Exit Sub
 
 ERR_LogClr:
