@@ -55,6 +55,8 @@ Public Class SltHyo_mlt
                 Lbbz(Waku1).Left = CInt(10 * HYU_w / 20)
                 Lbbz(Waku1).Height = CInt(HYU_h / 10)
                 Lbbz(Waku1).Width = CInt(7 * HYU_w / 20)
+                Lbbx(Waku1).Visible = True
+                Lbbz(Waku1).Visible = True
 
                 Dim ffs As Single
                 ' The font size follows the height. For example, 1080 / 16 gives 67.5 points
