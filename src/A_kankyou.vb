@@ -1553,21 +1553,16 @@ WRITE_ERR:
 
     ''' <summary>
     ''' Saves all settings to EnvFlnameW: each settings file as its writer wrote it, after a line with
-    ''' its name and line count.
+    ''' its name and line count. An error goes to the caller, which tells the user.
     ''' </summary>
     Public Sub KanSetWrite()
-        Dim RtnCod As Short
-        Try
-            Dim Env As New List(Of String)
-            For Each RecName As String In EnvFiles
-                Dim Lines As String() = System.IO.File.ReadAllLines(My.Application.Info.DirectoryPath & "\" & RecName, System.Text.Encoding.Default)
-                Env.Add(RecName & "," & Lines.Length)
-                Env.AddRange(Lines)
-            Next
-            EnvWrite(EnvFlnameW, Env)
-        Catch ex As Exception
-            RtnCod = MsgBox("環境設定ファイルが保存できません!" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "ERR-環境設定")
-        End Try
+        Dim Env As New List(Of String)
+        For Each RecName As String In EnvFiles
+            Dim Lines As String() = System.IO.File.ReadAllLines(My.Application.Info.DirectoryPath & "\" & RecName, System.Text.Encoding.Default)
+            Env.Add(RecName & "," & Lines.Length)
+            Env.AddRange(Lines)
+        Next
+        EnvWrite(EnvFlnameW, Env)
     End Sub
 
     ''' <summary>

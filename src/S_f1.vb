@@ -10,8 +10,8 @@ Public Class S_f1
         msg2 = "上書:ファイルを選択して保存。"
         msg3 = "新規:フォルダを選択、ファイル名を入力して保存。"
 
-        ' From here on, any runtime error skips to the next statement, so a failed dialog or write
-        ' still reaches the success message.
+        ' From here on, any runtime error skips to the next statement, so a failed dialog
+        ' still reaches the save step.
         On Error Resume Next
 
         Msgrc = MsgBox(msg1 & vbCrLf & msg2 & vbCrLf & msg3, MsgBoxStyle.Information + _
@@ -31,12 +31,12 @@ Public Class S_f1
 
         ' Four spaces are prepended so Right always has four characters; for example, "a" gives "
         ' A", which is not ".ENV", so ".env" is appended.
-        If UCase(A_string.Right("    " & EnvFlnameW.ToUpper, 4)) <> ".ENV" Then
-            EnvFlnameW = EnvFlnameW + ".env"
+        If UCase(A_string.Right("    " & DirW.ToUpper, 4)) <> ".ENV" Then
+            DirW = DirW + ".env"
         End If
 
         ' A name that is only the appended extension is rejected.
-        If UCase(EnvFlnameW) = ".ENV" Then
+        If UCase(DirW) = ".ENV" Then
             MsgBox("ファイル名がありません！")
             Exit Sub
         End If
@@ -47,6 +47,7 @@ Public Class S_f1
             ' The stored save name changes only after this second confirmation.
             EnvFlnameW = DirW
             TXT1.Text = EnvFlnameW
+            On Error GoTo WriteErr
             KanSetWrite()
 
 
@@ -57,6 +58,9 @@ Public Class S_f1
             Exit Sub
         End If
         Me.Close()
+        Exit Sub
+WriteErr:
+        MsgBox("環境設定ファイルが保存できません!" & vbCrLf & Err.Description, MsgBoxStyle.Critical, "ERR-環境設定")
     End Sub
 
     Private Sub S_f1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
