@@ -64,7 +64,7 @@ Public Class S_rnd2
             Call KEISAN()
 
 
-            Tttm(0).Focus()
+            Me.ActiveControl = Tttm(0)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "LOAD ERR")
         End Try
