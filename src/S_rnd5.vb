@@ -499,7 +499,7 @@ Public Class S_rnd5
             LB1.Top = PIC1.Height / 24
         Else
             LB1.Left = (PIC1.Width - LB1.Width) / 2
-            LB1.Top = PIC1.Top + (PIC1.Height / 24)
+            LB1.Top = PIC1.Height / 24
         End If
 
         ' Setting Checked raises the option's CheckedChanged handler, which also writes
@@ -585,6 +585,7 @@ Public Class S_rnd5
         TXT5.Text = 停止文字
 
         SD = LBM1.Font.Size
+        LBM1.Font = New Font(SBFONT, SD, LBM1.Font.Style)
         If SBBOLD = True Then LBM1.Font = New Font(SBFONT, SD, LBM1.Font.Style Or FontStyle.Bold)
         If SBITALIC = True Then LBM1.Font = New Font(SBFONT, SD, LBM1.Font.Style Or FontStyle.Italic)
         LBM2.Font = New Font(SBFONT, SD, LBM1.Font.Style)
@@ -627,6 +628,7 @@ L0:
         e.Graphics.DrawRectangle(rectpen, 57, 78, 159, 70)
         e.Graphics.DrawLine(rectpen, 110, 78, 110, 148)
         e.Graphics.DrawLine(rectpen, 163, 78, 163, 148)
+        rectpen.Dispose()
     End Sub
 
     ''' <summary>
