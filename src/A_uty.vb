@@ -113,4 +113,17 @@ Module A_uty
         If 音使用 = False Then Exit Sub
         My.Computer.Audio.Stop()
     End Sub
+
+    ''' <summary>
+    ''' The folder of a file path, for a file dialog's InitialDirectory; "" when the path is empty or
+    ''' not a valid path.
+    ''' </summary>
+    Public Function DirOf(ByVal path As String) As String
+        Try
+            If String.IsNullOrEmpty(path) Then Return ""
+            Return System.IO.Path.GetDirectoryName(path)
+        Catch
+            Return ""
+        End Try
+    End Function
  End Module

@@ -78,7 +78,7 @@ WriteErr:
         Dim ofd As New OpenFileDialog()
 
         With ofd
-            .InitialDirectory = TXT1.Text
+            .InitialDirectory = DirOf(TXT1.Text)
             .Filter =
                 "環境ファイル (*.env)|*.env"
             .FilterIndex = 1

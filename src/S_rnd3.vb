@@ -264,7 +264,7 @@ L0: '2014/12/12
 
         Dim dlg As New OpenFileDialog()
         With dlg
-            .InitialDirectory = PFNM(DrmSetFlg, Gindex)
+            .InitialDirectory = DirOf(PFNM(DrmSetFlg, Gindex))
             .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG|すべてのファイル(*.*)|*.*"
             .FilterIndex = 1
             .RestoreDirectory = True

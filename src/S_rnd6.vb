@@ -124,9 +124,9 @@ ErrorHand:
         Dim fd As New OpenFileDialog()
         ' 初期表示するディレクトリ
         With fd
-            ' The box holds a full file path, which becomes the dialog's start location; Cancel
+            ' The box holds a full file path, whose folder becomes the dialog's start location; Cancel
             ' leaves the box unchanged.
-            .InitialDirectory = Txtx(Index).Text
+            .InitialDirectory = DirOf(Txtx(Index).Text)
             ' [ファイルの種類]に表示される選択肢を指定する
             .Filter = "wav files (*.wav)|*.wav"
             ' [ファイルの種類]ではじめに選択されるもの
@@ -248,7 +248,13 @@ err1:
             CmdTst.Text = "STOP"
             ' Plays the highlighted box's current text, not SND_DATA, so unsaved edits can be
             ' tested.
-            My.Computer.Audio.Play(Txtx(S_IK).Text, AudioPlayMode.Background)
+            Try
+                My.Computer.Audio.Play(Txtx(S_IK).Text, AudioPlayMode.Background)
+            Catch
+                TstR1 = False
+                CmdTst.Text = "テスト"
+                MsgBox("サウンドのエラー" & vbCrLf & "ファイルの設定を確認してください！", MsgBoxStyle.Critical, "エラー")
+            End Try
         Else
             TstR1 = False
             CmdTst.Text = "テスト"

@@ -198,7 +198,7 @@ ErrorHandler:
         Dim ofd As New OpenFileDialog()
 
         With ofd
-            .InitialDirectory = A_main.AtaGam(Gindex)
+            .InitialDirectory = DirOf(A_main.AtaGam(Gindex))
             .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG|すべてのファイル(*.*)|*.*"
             .FilterIndex = 1
             .RestoreDirectory = True

@@ -173,7 +173,7 @@ Public Class S_sp3
         Dim dlg As OpenFileDialog = New OpenFileDialog()
         With dlg
             '初期表示するディレクトリ名を指定する
-            .InitialDirectory = Txtx(k).Text
+            .InitialDirectory = DirOf(Txtx(k).Text)
             'フィルタの選択
             .Filter = "wav files (*.wav)|*.wav"
             'はじめのファイルの種類を指定する

@@ -357,7 +357,7 @@ Public Class S_sp4
 
         oFileDialog = New OpenFileDialog
         With oFileDialog
-            .InitialDirectory = BackGamFNM
+            .InitialDirectory = DirOf(BackGamFNM)
             .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG|すべてのファイル(*.*)|*.*"
             .FilterIndex = 1
             .RestoreDirectory = True

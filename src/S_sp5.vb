@@ -195,7 +195,7 @@ Err_1:
     Private Sub CmdS2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS2.Click
         Dim FileDlg As New OpenFileDialog()
         With FileDlg
-            .InitialDirectory = WaitSndFnm
+            .InitialDirectory = DirOf(WaitSndFnm)
             .Filter = "ｻｳﾝﾄﾞﾌｧｲﾙ(MIDI/MP3)|*.mid;*.MP3|すべてのﾌｧｲﾙ(*.*)|*.*"
             .FilterIndex = 1
             .RestoreDirectory = True
@@ -211,7 +211,7 @@ Err_1:
     Private Sub CmdS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS1.Click
         Dim FileDlg As New OpenFileDialog()
         With FileDlg
-            .InitialDirectory = TkGamFnm
+            .InitialDirectory = DirOf(TkGamFnm)
             .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG|すべてのファイル(*.*)|*.*"
             .FilterIndex = 1
             .RestoreDirectory = True

@@ -161,7 +161,7 @@ Public Class S_tr5
     Private Sub CmdS0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS0.Click
         Dim OFDay As New OpenFileDialog()
         With OFDay
-            .InitialDirectory = Txt1.Text
+            .InitialDirectory = DirOf(Txt1.Text)
             .Filter = "csv files (*.csv)|*.csv"  '使用するフィルタを指定
             .FilterIndex = 1
             .RestoreDirectory = True
