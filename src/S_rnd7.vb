@@ -206,6 +206,7 @@ MRR:
         NM = Int(TmCnt * PIC1.Width / 10)
 
         VGT.FillRectangle(BRS1, 0, HC1 - 2, NM, 4)
+        VGT.Dispose()
 
         ' The Interval is left at the default 100 ms, so 10 ticks make the 1000 ms the recording
         ' asks for. The bar grows by 64 px per tick.
@@ -264,7 +265,15 @@ MRR:
     Private Sub VoiceAnz()
 
         ' The recording is 8000 Hz, 8-bit, mono, so one second is 8000 sample bytes. A missing
-        ' file throws here and is not caught.
+        ' file is reported as a microphone error and ends the test.
+        If Not System.IO.File.Exists(WaveFLnam) Then
+            MsgBox("マイクが機能していません！", MsgBoxStyle.Exclamation, "マイクの異常")
+            CmdTst.Enabled = True
+            CmdStp.Enabled = False
+            FRM1.Enabled = True
+            TstDo = False
+            Exit Sub
+        End If
         Dim file As New System.IO.FileStream(WaveFLnam, System.IO.FileMode.Open, System.IO.FileAccess.Read)
         Dim buff(CType(file.Length - 1, Integer)) As Byte
         Dim I As Integer
@@ -310,11 +319,11 @@ MRR:
         ' SndCutLV 20, LMT1 = Int(25.6) = 25, and only deviations of 26 or more add to MAX1.
         LMT1 = Int(128 * SndCutLV / 100)
 
-        If RL < 6445 Then DDMAX = RL Else DDMAX = 6445
+        If RL < 6446 Then DDMAX = RL - 1 Else DDMAX = 6445
 
         ' This covers 6400 samples, from byte 46 to 6445, which is 0.8 s at 8000 bytes/s.
         ' DDV(1..6400) is what VoiceHHH draws.
-        For I = 46 To 6445
+        For I = 46 To DDMAX
 
             DDV(I - 45) = buff(I)
 
