@@ -247,7 +247,13 @@ ERR_:
             CmdTst.Text = "STOP"
             ' This plays the row last entered or browsed (S_IK), whether or not that row is
             ' ticked. S_IK is 0 until then, which matches the highlight set on row 0 at load.
-            My.Computer.Audio.Play(Txtx(S_IK).Text, AudioPlayMode.Background)
+            Try
+                My.Computer.Audio.Play(Txtx(S_IK).Text, AudioPlayMode.Background)
+            Catch ex As Exception
+                TstR1 = False
+                CmdTst.Text = "テスト"
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "TEST ERR")
+            End Try
         Else
             TstR1 = False
             CmdTst.Text = "テスト"
