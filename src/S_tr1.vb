@@ -64,16 +64,18 @@ Public Class S_tr1
         SaveFileDialog1.Title = "抽選ログの保存"
         SaveFileDialog1.Filter = "CSVﾌｧｲﾙ|*.CSV"
         ' ダイアログボックスを表示する
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            Exit Sub
+        End If
         '======================================
         ' ファイル名セット
         FLname5 = SaveFileDialog1.FileName
-        ' Appends ".CSV" unless the name already ends with it, ignoring case. A cancelled dialog
-        ' gives an empty name, which becomes ".CSV" here.
+        ' Appends ".CSV" unless the name already ends with it, ignoring case. An empty name
+        ' becomes ".CSV" here.
         If UCase(A_string.Right("    " + FLname5.ToUpper, 4)) <> ".CSV" Then
             FLname5 = FLname5 + ".CSV"
         End If
-        ' Catches the cancelled or empty name from the step above.
+        ' Catches the empty name from the step above.
         If UCase(FLname5) = ".CSV" Then
             MsgBox("ファイル名がありません！")
             Exit Sub
@@ -146,7 +148,13 @@ Public Class S_tr1
         ' FreeFile must be called after FREENO1 is opened, or it would return the same number.
         FREENO2 = FreeFile()
         FileClose(FREENO2)
-        FileOpen(FREENO2, FLname5, OpenMode.Output)      ' ## OPEN
+        Try
+            FileOpen(FREENO2, FLname5, OpenMode.Output)      ' ## OPEN
+        Catch ex As Exception
+            FileClose(FREENO1)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "FileOpen")
+            Exit Sub
+        End Try
         Dim LK As Long = FileLen(LogFlName) / Len(LTDATA1)
         Dim L1, LB As Long
         Dim UF1 As String
