@@ -257,6 +257,10 @@ Public Class S_tr2
                 ' Lets the stop button's click run. MKstp is checked only at the top of each draw.
                 Application.DoEvents()
 
+                If IsDisposed Then
+                    Exit Sub
+                End If
+
                 If MKstp = True Then
 
                     LB1.Visible = False
@@ -310,13 +314,15 @@ Public Class S_tr2
         End If
 
 
-        ' Errors from here on are ignored and execution continues.
+        ' Errors from here on do not stop execution; Err is checked after the file is written.
         On Error Resume Next
 
         SaveFileDialog1.Title = "テキストファイルの保存"
         SaveFileDialog1.Filter = "ﾃｷｽﾄﾌｧｲﾙ|*.TXT"
 
-        SaveFileDialog1.ShowDialog()         'ﾌｧｲﾙ名をこのサブの変数へ移す
+        If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then         'ﾌｧｲﾙ名をこのサブの変数へ移す
+            Exit Sub
+        End If
         FNM = SaveFileDialog1.FileName
 
         ' The padding keeps Right(…, 4) valid for names shorter than four characters.
@@ -324,7 +330,7 @@ Public Class S_tr2
             FNM = FNM & ".TXT"
         End If
 
-        ' A cancelled dialog leaves an empty name, which the step above turns into ".TXT".
+        ' An empty name, which the step above turns into ".TXT", is rejected.
         If UCase(FNM) = ".TXT" Then
             MsgBox("ﾌｧｨﾙ名がありません！")
             Exit Sub
@@ -332,12 +338,17 @@ Public Class S_tr2
 
 
         FileClose(FileNm)
+        Err.Clear()
         FileOpen(FileNm, FNM, OpenMode.Output)
         For M = 0 To List1.Items.Count - 1
             ' WriteLine puts each list line in double quotes.
             WriteLine(FileNm, List1.Items.Item(M))
         Next M
         FileClose(FileNm)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, vbExclamation)
+            Exit Sub
+        End If
         MsgBox("作成しました!")
 
 
@@ -547,24 +558,28 @@ test7:
 
 
         FileClose(FileNm)
-        ' There is no error handler here, so a missing or malformed file raises to the caller. The
-        ' field order must match RndRelWrite_EVC01: 16 triples, then six totals.
+        ' A missing or malformed file raises to the caller, after the file is closed. The field
+        ' order must match RndRelWrite_EVC01: 16 triples, then six totals.
         FileOpen(FileNm, FFF, OpenMode.Input)
+        Try
 
-        M = 0
-        N = 0
-        For M = 0 To 15
-            Input(FileNm, HONSUU(N))
-            Input(FileNm, ATASUU(N))
-            Input(FileNm, KAK_P1(N))
-            N = N + 1
-        Next M
-        Input(FileNm, ZENSUU)
-        Input(FileNm, KAK_OUT1)
-        Input(FileNm, KAK_OUT2)
-        Input(FileNm, KAK_OUT3)
-        Input(FileNm, 残本数)
-        Input(FileNm, SpKakType)
+            M = 0
+            N = 0
+            For M = 0 To 15
+                Input(FileNm, HONSUU(N))
+                Input(FileNm, ATASUU(N))
+                Input(FileNm, KAK_P1(N))
+                N = N + 1
+            Next M
+            Input(FileNm, ZENSUU)
+            Input(FileNm, KAK_OUT1)
+            Input(FileNm, KAK_OUT2)
+            Input(FileNm, KAK_OUT3)
+            Input(FileNm, 残本数)
+            Input(FileNm, SpKakType)
+        Finally
+            FileClose(FileNm)
+        End Try
 
 
         ' ATA_P3 to ATA_P6 cap the wins allowed under each special table. Once ATASUU reaches a
