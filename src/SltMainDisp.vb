@@ -2025,7 +2025,7 @@ DRMLIM:
         ' Drm_suu must be at least 2, or this loop never ends.
         Do
             Wk_SD2 = Int(Rnd() * Drm_suu) + 1
-            If Wk_SD2 <> Drm_suu Then Exit Do
+            If Wk_SD2 <> PreSD3 Then Exit Do
             Application.DoEvents()
         Loop
 
@@ -2397,7 +2397,7 @@ DRMLIM:
                 Case 30
                     If NTop3 = Vdat(Wk_SD2) Then
                         DrmActLevel = 31
-
+                        NTopAdd3 = 0
                     End If
             End Select
 

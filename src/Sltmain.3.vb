@@ -11,11 +11,11 @@ Partial Public Class Sltmain
 
         Randomize()
         Dim LastSD3 As Integer
-        ' Rerolls until the value differs from Drm_suu, giving 1..Drm_suu-1; with Drm_suu of 1
+        ' Rerolls until the value differs from PreSD3, giving any other symbol; with Drm_suu of 1
         ' this loop never ends.
         While (1)
             LastSD3 = Int(Rnd() * Drm_suu) + 1
-            If LastSD3 <> Drm_suu Then
+            If LastSD3 <> PreSD3 Then
                 Exit While
             End If
             Application.DoEvents()
@@ -359,6 +359,7 @@ Partial Public Class Sltmain
                 Case 30
                     If NTop3 = Vdat(Nxtsd) Then
                         DrmActLevel = 31
+                        NTopAdd3 = 0
                     End If
             End Select
 
