@@ -902,6 +902,7 @@ zzz1:
         Dim wP5 As Single
         Dim wP6 As Single
         Dim wP7 As Single
+        Dim ZANSUU As Long = 0
 
         NM5 = 0
 
@@ -975,6 +976,7 @@ zzz1:
             wP4 = wP4 + KAK_P4(I)
             wP5 = wP5 + KAK_P5(I)
             wP6 = wP6 + KAK_P6(I)
+            ZANSUU = ZANSUU + (HONSUU(I) - ATASUU(I))
         Next I
 
         ' Each value is the loss chance of its table: a table total of 0.3 gives 0.7.
@@ -988,7 +990,7 @@ zzz1:
 
         ' When every remaining ticket is a prize, the special tables are switched off and all
         ' tables fall back to KAK_P1.
-        If KAK_OUT3 = 0 Then        'オール当たりは無効
+        If KAK_OUT3 = 0 Or (残本数 >= 1 And ZANSUU = 残本数) Then        'オール当たりは無効
 
             KakDft1 = 0
             KaKuse1 = False

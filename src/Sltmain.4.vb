@@ -578,7 +578,6 @@ Partial Public Class Sltmain
             If A_main.KAK_OUT2 >= A_main.KAK_OUT1 Then
                 For i = A_main.Drm_suu - 1 To 0 Step -1
                     If A_main.HONSUU(i) > A_main.ATASUU(i) Then
-                        A_main.ATASUU(i) += 1 '当たったら足す
                         If A_main.HONSUU(i) <= A_main.ATASUU(i) Then
                             A_main.KAK_P1(i) = 0
                             A_main.KAK_P2(i) = 0
@@ -600,7 +599,6 @@ Partial Public Class Sltmain
                 End If
             End If
             If HitCHK = False Then
-                A_main.KAK_OUT2 += 1
                 SDnum = 99
             End If
         End If
@@ -686,6 +684,7 @@ Partial Public Class Sltmain
         Dim P4T As Single
         Dim P5T As Single
         Dim P6T As Single
+        Dim ZANSUU As Long = 0
         For i = 0 To A_main.Drm_suu - 1
             P1T = P1T + A_main.KAK_P1(i)
             P2T = P2T + A_main.KAK_P2(i)
@@ -693,6 +692,7 @@ Partial Public Class Sltmain
             P4T = P4T + A_main.KAK_P4(i)
             P5T = P5T + A_main.KAK_P5(i)
             P6T = P6T + A_main.KAK_P6(i)
+            ZANSUU = ZANSUU + (A_main.HONSUU(i) - A_main.ATASUU(i))
         Next
         ' Whatever the tiers don't cover is the miss chance: a base sum of 0.85 leaves 0.15.
         A_main.KAK_OUT3 = 1 - P1T
@@ -701,9 +701,9 @@ Partial Public Class Sltmain
         A_main.KakDft3 = 1 - P4T
         A_main.KakDft4 = 1 - P5T
         A_main.KakDft5 = 1 - P6T
-        ' A zero miss chance means every remaining draw must pay a prize. So all alternative
-        ' tables are switched off and copied from the base table.
-        If A_main.KAK_OUT3 = 0 Then
+        ' A zero miss chance, or as many prizes left as draws, means every remaining draw must pay
+        ' a prize. So all alternative tables are switched off and copied from the base table.
+        If A_main.KAK_OUT3 = 0 Or (A_main.残本数 >= 1 And ZANSUU = A_main.残本数) Then
             A_main.KakDft1 = 0
             A_main.KaKuse1 = False
             '当選条件1が全部上がってしまったらランク通りの抽選となる。
