@@ -264,8 +264,8 @@ DatErr:
             Client.DR3 = Trim(Str(SD1))
             Client.DR4 = Trim(Str(SD2))
             Client.DR5 = Trim(Str(SD3))
-            ' The "hh" format gives a 12-hour clock with no AM/PM marker.
-            Client.DR6 = Format(Now, "yy/MM/dd") & " " & Format(Now, "hh:mm:ss")
+            ' The "HH" format gives a 24-hour clock.
+            Client.DR6 = Format(Now, "yy/MM/dd") & " " & Format(Now, "HH:mm:ss")
             If REACH_STP = True Then
                 Client.DR7 = "R"
                 Client.DR8 = Trim(Str(StopPT))
@@ -306,7 +306,7 @@ DatErr:
             Client.DR3 = Trim(Str(SD1))
             Client.DR4 = Trim(Str(SD2))
             Client.DR5 = Trim(Str(SD3))
-            Client.DR6 = Format(Now, "yy/MM/dd") & " " & Format(Now, "hh:mm:ss")
+            Client.DR6 = Format(Now, "yy/MM/dd") & " " & Format(Now, "HH:mm:ss")
             If REACH_STP = True Then
                 Client.DR7 = "R"
                 Client.DR8 = Trim(Str(StopPT))
@@ -351,6 +351,14 @@ DatErr:
         If SD3 <> SX3 Then Stop
     End Sub
 
+    Private FileCursors As New System.Collections.Generic.Dictionary(Of String, Cursor)
+    Private Function FileCursor(ByVal Nm As String) As Cursor
+        If Not FileCursors.ContainsKey(Nm) Then
+            FileCursors(Nm) = New Cursor(My.Application.Info.DirectoryPath & "\" & Nm)
+        End If
+        Return FileCursors(Nm)
+    End Function
+
     Private Sub BOTHYO(ByVal BotDM As String)
         Select Case BotDM
             Case "ストップ"
@@ -365,7 +373,7 @@ DatErr:
                     End If
                 End If
                 BotNow = A_main.ストップ文字
-                Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\stop2.ico")
+                Me.Cursor = FileCursor("stop2.ico")
             Case "加速"
                 If A_main.BackBtHyo = True Then
                     BOT1.Text = A_main.加速文字
@@ -386,15 +394,10 @@ DatErr:
                 End If
                 WakuPaintStart()
                 BotNow = A_main.スタート文字
-                If OutReady = False And A_main.OutOpx = True And A_main.OutStartSyu = 1 Then
-                    Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\wait2.ico")
+                If (OutReady = False And A_main.OutOpx = True And A_main.OutStartSyu = 1) Or (StartLockReady = False And A_main.StartLock >= 1) Then
+                    Me.Cursor = FileCursor("wait2.ico")
                 Else
-                    Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\go2.ico")
-                End If
-                If StartLockReady = False And A_main.StartLock >= 1 Then
-                    Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\wait2.ico")
-                Else
-                    Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\go2.ico")
+                    Me.Cursor = FileCursor("go2.ico")
                 End If
                 If A_main.StopHow = 2 Then
                     MkuActive = True
@@ -445,8 +448,9 @@ DatErr:
     End Sub
 
     ''' <summary>
-    ''' HeGK wraps the values around once. Example: HeGK 1000, HeSig 40, N1 100, Hdat(P1) 950. Then
-    ''' H2 is 90. FL1 0 gives 90-950 = -860, which wraps to 140. Any other FL1 gives 950-90 = 860.
+    ''' HeGK wraps the values around once. N1 and Hdat are drum tops, 0 or below. Example: HeGK 600,
+    ''' HeSig 120, N1 -200, Hdat(P1) -600. Then H2 is -230. FL1 0 gives 600-230 = 370. Any other FL1
+    ''' gives -(-230+600) = -370, which wraps to 230.
     ''' </summary>
     Private Function DrmSabun(ByVal N1 As Long, ByVal P1 As Integer, ByVal FL1 As Integer) As Long
         Dim H2 As Long
