@@ -90,6 +90,36 @@ Public Class LotteryTests
     End Sub
 
     <Fact>
+    Public Sub ABatchDrawOfBlanksBooksOneMiss()
+        QuickGame()
+        For i As Integer = 0 To 15
+            ATASUU(i) = HONSUU(i) : KAK_P1(i) = 0
+        Next
+        RndSetWrite()
+        MltUse = 1 : MltMax = 3 : MltKey = 2 : KanSetD()
+        Dim form As Sltmain = SLLOT6.My.MyProject.Forms.Sltmain
+        Answering(Sub() form.Show(), "OK")
+        Press(form, Keys.Right) : Press(form, Keys.Right)
+        Answering(Sub() Press(form, Keys.Enter), "OK")
+        RndSetRead()
+        Assert.Equal(1L, KAK_OUT2)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TheMultiDrawResultShowsTheMissRowAfterEveryPrize()
+        QuickGame()
+        ハズレ表示 = True : KanSet1()
+        Drm_suu = 2 : KanriWrite()
+        MltGoSuu = 3 : AtaMlt(1) = 1 : AtaMlt(2) = 2 : AtaMlt(3) = 99
+        Dim form As SltHyo_mlt = SLLOT6.My.MyProject.Forms.SltHyo_mlt
+        Answering(Sub() form.Show(), "OK")
+        Assert.Equal("はずれ", form.HYO2.Text)
+        Assert.True(form.HYO2.Visible)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub EscapeDuringADisplaySpinClosesTheScreen()
         QuickGame()
         停止時間 = 30 : KanSet1()
