@@ -46,7 +46,7 @@ Public Class SltHyo_mlt
                 ' height of 1080, row 0 has top 54 and row 1 has top 162, each 108 high.
                 Lbbx(Waku1).Top = CInt((Waku1 + 0.5) * HYU_h / 10)
                 ' The name column spans 3/20 to 10/20 of the width, and the count column spans
-                ' 10/20 to 17/20. Ata_hyo_Paint draws its lines over the same 3/20 to 17/20 span.
+                ' 10/20 to 17/20. SltHyo_mlt_Paint draws its lines over the same 3/20 to 17/20 span.
                 Lbbx(Waku1).Left = CInt(3 * HYU_w / 20)
                 Lbbx(Waku1).Height = CInt(HYU_h / 10)
                 Lbbx(Waku1).Width = CInt(7 * HYU_w / 20)
@@ -246,7 +246,7 @@ Public Class SltHyo_mlt
     ''' A click on the form closes it only when マウス使用 is set, but a click on any label always closes
     ''' it.
     ''' </summary>
-    Private Sub Ata_hyo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
+    Private Sub SltHyo_mlt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
 
         If マウス使用 = True Then
             Me.Close()
@@ -254,7 +254,7 @@ Public Class SltHyo_mlt
 
     End Sub
 
-    Private Sub Ata_hyo_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub SltHyo_mlt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
 
         Dim p As New Pen(ColorTranslator.FromWin32(CInt(本数文字色)))
         p.Width = 3

@@ -3,7 +3,7 @@ Public Class S_tr5
         Dispose()
     End Sub
 
-    Private Sub S_tr2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub S_tr5_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' シーケンスファイル読み込み
             KanRead1()  '初期ロード

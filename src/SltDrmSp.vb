@@ -1246,7 +1246,7 @@ ErrMsg:
     ''' Paint always draws the frame in ドラム枠色, so a colour from a timer tick or a stop lasts only
     ''' until the next repaint.
     ''' </summary>
-    Private Sub Sltmain_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub SltDrmSp_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Dim g As Graphics
         Dim p As Pen
         Dim WC As Long

@@ -75,7 +75,7 @@ Public Class SltMainEdit
     Private wky2 As Single
     Private PtFlg As Int16
     Private Const PI3 As Double = 3.141592
-    Private Sub SltMainDisp_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub SltMainEdit_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' The cursor is clipped only when MsAreLmt is set. With a 1920x1080 screen the clip is x
         ' 96, y 972, 1728 wide and 54 high, a strip near the bottom edge.
         If MsAreLmt = False Then Exit Sub
@@ -91,13 +91,13 @@ Public Class SltMainEdit
         'マウスカーソルの移動できる範囲を制限する
         System.Windows.Forms.Cursor.Clip = rect
     End Sub
-    Private Sub SltMainDisp_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub SltMainEdit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Dim rect As Rectangle = New Rectangle(0, 0, 0, 0)
         'マウスカーソルの移動できる範囲の制限を解除する
         System.Windows.Forms.Cursor.Clip = rect
         Me.Dispose()
     End Sub
-    Private Sub SltMainDisp_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub SltMainEdit_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         DRMG(0).Image = Nothing
         DRMG(1).Image = Nothing
         DRMG(2).Image = Nothing
