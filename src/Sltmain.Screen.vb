@@ -3,7 +3,8 @@ Option Explicit On
 
 ''' <summary>
 ''' The lottery screen's own handlers, start routine and screen set-up, after SltMainDisp and
-''' SltDrmSp; the spin, reach, draw and stop routines are in Sltmain.2 to .5.
+''' SltDrmSp; the spin, reach, draw and stop routines are in Sltmain.Spin, .ReachStops, .Draw and
+''' .RecordsAndFrame.
 ''' </summary>
 Partial Public Class Sltmain
 
