@@ -351,7 +351,7 @@ DatErr:
         If SD3 <> SX3 Then Stop
     End Sub
 
-    Private FileCursors As New System.Collections.Generic.Dictionary(Of String, Cursor)
+    Private FileCursors As New Dictionary(Of String, Cursor)
     Private Function FileCursor(ByVal Nm As String) As Cursor
         If Not FileCursors.ContainsKey(Nm) Then
             FileCursors(Nm) = New Cursor(My.Application.Info.DirectoryPath & "\" & Nm)
