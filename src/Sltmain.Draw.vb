@@ -578,12 +578,6 @@ Partial Public Class Sltmain
             If A_main.KAK_OUT2 >= A_main.KAK_OUT1 Then
                 For i = A_main.Drm_suu - 1 To 0 Step -1
                     If A_main.HONSUU(i) > A_main.ATASUU(i) Then
-                        If A_main.HONSUU(i) <= A_main.ATASUU(i) Then
-                            A_main.KAK_P1(i) = 0
-                            A_main.KAK_P2(i) = 0
-                            A_main.KAK_P3(i) = 0
-                            A_main.KAK_P4(i) = 0
-                        End If
                         SD1 = i + 1
                         SD2 = i + 1
                         SD3 = i + 1
