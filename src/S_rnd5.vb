@@ -492,15 +492,10 @@ Public Class S_rnd5
 
         LN3.BorderColor = ColorTranslator.FromWin32(停止枠色)
 
-        If ストップ使用 = True Then
-            ' Centres LB1 in PIC1: (239 − 187) / 2 = 26. Top is 149 / 24 ≈ 6.2, which becomes 6 on
-            ' assignment.
-            LB1.Left = (PIC1.Width - LB1.Width) / 2
-            LB1.Top = PIC1.Height / 24
-        Else
-            LB1.Left = (PIC1.Width - LB1.Width) / 2
-            LB1.Top = PIC1.Height / 24
-        End If
+        ' Centres LB1 in PIC1: (239 − 187) / 2 = 26. Top is 149 / 24 ≈ 6.2, which becomes 6 on
+        ' assignment.
+        LB1.Left = (PIC1.Width - LB1.Width) / 2
+        LB1.Top = PIC1.Height / 24
 
         ' Setting Checked raises the option's CheckedChanged handler, which also writes
         ' A_main.KEY説明 and the LSB visibility.
