@@ -264,10 +264,19 @@ MRR:
     End Sub
     Private Sub VoiceAnz()
 
-        ' The recording is 8000 Hz, 8-bit, mono, so one second is 8000 sample bytes. A missing
-        ' file is reported as a microphone error and ends the test.
-        If Not System.IO.File.Exists(WaveFLnam) Then
-            MsgBox("マイクが機能していません！", MsgBoxStyle.Exclamation, "マイクの異常")
+        ' The recording is 8000 Hz, 8-bit, mono, so one second is 8000 sample bytes.
+        Dim I As Integer
+        Dim VL&
+        Dim RL&
+        Dim HDR() As Byte
+        Dim GG1&
+        Dim MAX1&
+
+        ' A missing file, or one of 44 bytes or less, holds no samples, so the controls are reset
+        ' and the test ends as if stopped.
+        If Not System.IO.File.Exists(WaveFLnam) OrElse FileLen(WaveFLnam) <= 44 Then
+            VL = MsgBox("マイクが機能していません！", MsgBoxStyle.Exclamation, "マイクの異常")
+
             CmdTst.Enabled = True
             CmdStp.Enabled = False
             FRM1.Enabled = True
@@ -276,26 +285,6 @@ MRR:
         End If
         Dim file As New System.IO.FileStream(WaveFLnam, System.IO.FileMode.Open, System.IO.FileAccess.Read)
         Dim buff(CType(file.Length - 1, Integer)) As Byte
-        Dim I As Integer
-        Dim VL&
-        Dim RL&
-        Dim HDR() As Byte
-        Dim GG1&
-        Dim MAX1&
-
-        ' A file of 44 bytes or less holds no samples, so the controls are reset and the test ends
-        ' as if stopped.
-        If file.Length <= 44 Then
-            VL = MsgBox("マイクが機能していません！", MsgBoxStyle.Exclamation, "マイクの異常")
-            file.Close()
-            file.Dispose()
-
-            CmdTst.Enabled = True
-            CmdStp.Enabled = False
-            FRM1.Enabled = True
-            TstDo = False
-            Exit Sub
-        End If
 
         RL = buff.Length
         '  fileストリームの内容を読み込む
