@@ -3,6 +3,8 @@ Module A_kankyou
     Public Const MAX_GAME As Integer = 18
     ' Win sounds, one a prize.
     Public Const MAX_ATASND As Integer = 16
+    ' True while KanInit runs.
+    Private KanInitNow As Boolean
 
     ''' <summary>
     ''' Reads KANKYOU1.REC from the program folder into the general timing and switch settings.
@@ -18,12 +20,11 @@ Module A_kankyou
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOU1.REC"
 
+        ' From here on, any failure jumps to READ_ERR. That includes a missing file, a value that
+        ' cannot convert to its variable's type and reaching the end of a short file.
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        ' From here on, any read failure jumps to READ_ERR. That includes a value that cannot
-        ' convert to its variable's type and reaching the end of a short file.
-        On Error GoTo READ_ERR
 
         Input(RecNo, 停止時間)          '停止時間秒数      Integer
         Input(RecNo, リーチ時間)        'リーチ時間秒数    Integer
@@ -73,10 +74,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOU2.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         Input(RecNo, 抽選背景色)        '抽選背景色        Long(色)
         Input(RecNo, ドラム枠色)        'ドラム枠色_・・・・Long(色)
@@ -161,10 +161,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOU3.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         For ISND = 0 To 5
 
@@ -199,10 +198,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOU4.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         ' The entry count comes from MAX_GAME, not from the file. A file with fewer than MAX_GAME
         ' pairs runs out and triggers READ_ERR.
@@ -234,10 +232,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOU5.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         For I = 0 To MAX_GAME - 1
             Input(RecNo, AtaGam(I))
@@ -270,10 +267,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOU6.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         For I = 0 To MAX_ATASND - 1
             Input(RecNo, AtaSnd(I))
@@ -304,10 +300,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOU7.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         Input(RecNo, BackGamUse)    '背景ゲームファイル使用
         Input(RecNo, BackGamFNM)    '背景ゲームファイル名
@@ -346,10 +341,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOU8.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         Input(RecNo, TkGamUse)
         Input(RecNo, TkGamFnm)
@@ -384,10 +378,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOU9.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         For J = 0 To 8
             Input(RecNo, WakuCol(J))
@@ -425,10 +418,10 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOUA.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
 
-        On Error GoTo READ_ERR
         For J = 0 To 9
             Input(RecNo, SpKaku(J))
         Next
@@ -459,10 +452,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOUB.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         Input(RecNo, SndGoLV)
         Input(RecNo, SndCutLV)
@@ -493,10 +485,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOUC.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         Input(RecNo, EnvFlnameR)
         Input(RecNo, EnvFlnameW)
@@ -527,10 +518,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOUD.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         Input(RecNo, MltUse)                'Long
         Input(RecNo, MltStartSet)           'Long
@@ -586,10 +576,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOUF.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         Input(RecNo, OutOpx)                'Long
         Input(RecNo, OutStartSyu)           'Long
@@ -619,10 +608,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOUG.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         Input(RecNo, DrmSizeA)      'Public Boolean      'ドラムサイズ自動
         Input(RecNo, DrmSizeValue)  'Public Integer      'ドラムH幅
@@ -666,10 +654,9 @@ READ_ERR:
         RecNo = FreeFile()
         RecBody = My.Application.Info.DirectoryPath & "\KANKYOUH.REC"
 
+        On Error GoTo READ_ERR
         FileClose(RecNo)
         FileOpen(RecNo, RecBody, OpenMode.Input)
-
-        On Error GoTo READ_ERR
 
         Input(RecNo, 回転間隔1)             'Public Integer = 17
         Input(RecNo, 回転間隔2)             'Public Integer = 21
@@ -694,11 +681,14 @@ READ_ERR:
     ''' <summary>
     ''' Sets every group back to its fixed default and saves each group right after setting it, so
     ''' all sixteen files are rewritten. An information box always appears first. After a read error
-    ''' the user therefore sees two messages.
+    ''' the user therefore sees two messages. A save that fails while it runs shows its message but
+    ''' starts no second reset, which would fail the same way again.
     ''' </summary>
     Public Sub KanInit()
 
         Dim J As Short
+        If KanInitNow Then Exit Sub
+        KanInitNow = True
         Dim CRTNCOD As Long = MsgBox("環境設定を初期値に戻します。", MsgBoxStyle.Information, "初期設定")
 
         停止時間 = 7
@@ -1017,6 +1007,7 @@ READ_ERR:
         動作間隔 = 30
 
         KanSetH()
+        KanInitNow = False
 
     End Sub
 
@@ -1104,7 +1095,7 @@ READ_ERR:
         Exit Sub
 
 ' On a write failure the file is closed and KanInit resets all settings, then saves every group
-' again.
+' again. A failure during those saves ends with its message, since KanInit is already running.
 WRITE_ERR:
         RtnCod = MsgBox("環境設定データが不正です!(WRITE-1)" & vbCrLf & "出荷時に戻します。", MsgBoxStyle.Critical, "ERR-環境設定")
         FileClose(RecNo)

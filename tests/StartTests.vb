@@ -26,6 +26,24 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub SettingsFilesThatCannotBeReadOrWrittenGoBackToTheDefaultsOnce()
+        FreshInstall()
+        Dim second As String = Path.Combine(ProgramDir(), "KANKYOU2.REC")
+        File.Delete(second)
+        停止時間 = 2
+        Assert.Equal({"ERR-環境設定", "初期設定"}, Answering(Sub() KanRead2(), "OK"))
+        Assert.True(File.Exists(second))
+        Assert.Equal(7, 停止時間)
+
+        File.Delete(second) : Directory.CreateDirectory(second)
+        Try
+            Assert.Equal({"ERR-環境設定", "初期設定", "ERR-環境設定"}, Answering(Sub() KanSet2(), "OK"))
+        Finally
+            Directory.Delete(second)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub IdRegistrationRefusesAnIdAndKeepsTrialMode()
         Get_WMI()
         Assert.True(SikiSet())
