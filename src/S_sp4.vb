@@ -69,7 +69,7 @@ Public Class S_sp4
         PIC1.Height = PIC1.Width * GAM_H / GAM_W
         Me.RC1.Left = 20 : Me.RC1.Top = 40
         Me.RC1.Width = 480 : Me.RC1.Height = 480 * GAM_H / GAM_W
-        LB9.Top = PIC1.Top + PIC1.Height - (PIC1.Height / 12)
+        LB9.Top = PIC1.Height - (PIC1.Height / 12)
         LB7.Font = New Font(見出FONT, KI, FontStyle.Regular)
         If 見出BOLD = True Then '-- ボールドスタイル
             LB7.Font = New Font(見出FONT, KI, LB7.Font.Style Or FontStyle.Bold)
@@ -98,7 +98,7 @@ Public Class S_sp4
             End If
         Else
             LB7.Left = (PIC1.Width - LB7.Width) / 2
-            LB7.Top = PIC1.Top + PIC1.Height / 24
+            LB7.Top = PIC1.Height / 24
             LB7.Height = PIC1.Height / 7
             LB8.Visible = False
         End If

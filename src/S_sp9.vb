@@ -154,7 +154,7 @@ Public Class S_sp9
         LB8.Left = LB7.Left
         LB8.Width = LB7.Width
         LB8.Height = LB7.Height
-        LB9.Top = PIC1.Top + PIC1.Height - PIC1.Height / 12
+        LB9.Top = PIC1.Height - PIC1.Height / 12
 
         If ストップ使用 = True Then
             If BackBtHyo = True Then

@@ -56,6 +56,20 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub TheKeyHintSitsInsideEachPreview()
+        FreshInstall()
+        KEY説明 = True : KanSet2()
+        For Each form As Form In New Form() {New S_spb(), New S_sp4(), New S_sp9()}
+            Answering(Sub() form.Show(), "OK")
+            Dim preview As Control = form.Controls.Find("PIC1", True)(0)
+            Dim hint As Control = form.Controls.Find("LB9", True)(0)
+            Assert.True(hint.Visible)
+            Assert.InRange(hint.Bottom, 0, preview.Height)
+            form.Close()
+        Next
+    End Sub
+
+    <Fact>
     Public Sub CountDialogSavesCountsAndRecomputesTheOdds()
         FreshInstall()
         Dim form As New S_rnd1()
