@@ -665,7 +665,7 @@ L0:
     End Sub
 
     Private Sub OA3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OA3.CheckedChanged
-        MltStartSyu = 1
+        MltStartSyu = 2
         LB8.BackColor = Color.Transparent
         LB8.BorderStyle = BorderStyle.None
     End Sub
@@ -677,7 +677,7 @@ L0:
     End Sub
 
     Private Sub OB2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OB2.CheckedChanged
-        MltStartSyu = 1
+        MltHyoAtaSyu = 1
         LB5.BackColor = Color.Transparent
         LB5.BorderStyle = BorderStyle.Fixed3D
 
@@ -685,7 +685,7 @@ L0:
     End Sub
 
     Private Sub OB3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OB3.CheckedChanged
-        MltStartSyu = 2
+        MltHyoAtaSyu = 2
         LB5.BackColor = Color.Transparent
         LB5.BorderStyle = BorderStyle.None
     End Sub
