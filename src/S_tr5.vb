@@ -180,4 +180,12 @@ Public Class S_tr5
             CmdS0.Enabled = False
         End If
     End Sub
+
+    Private Sub OP11_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OP11.CheckedChanged
+        If OP11.Checked Then
+            CmdS0.Enabled = True
+        Else
+            CmdS0.Enabled = False
+        End If
+    End Sub
 End Class

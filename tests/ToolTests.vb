@@ -49,4 +49,15 @@ Public Class ToolTests
         Assert.False(OutOpx)
         Assert.Equal(1S, DisPlayMode)
     End Sub
+
+    <Fact>
+    Public Sub EveryAutoModeCanPickItsSequenceFile()
+        FreshInstall()
+        Dim form As New S_tr5()
+        Answering(Sub() form.Show(), "OK")
+        form.OP4.Checked = True
+        form.OP11.Checked = True
+        Assert.True(form.CmdS0.Enabled)
+        form.Close()
+    End Sub
 End Class
