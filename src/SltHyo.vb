@@ -266,6 +266,8 @@ Public Class SltHyo
         If アタリITALIC = True Then
             LB1.Font = New Font(アタリFONT, LB1.Font.Size, LB1.Font.Style Or FontStyle.Italic)
         End If
+        ' Clears a picture left by the previous result of a multi-draw.
+        Me.BackgroundImage = Nothing
         Me.BackColor = ColorTranslator.FromWin32(アタリ背景色)
         LB1.ForeColor = ColorTranslator.FromWin32(アタリ文字色)
         ' Results 17, 18 and 99 use the ハズレ font and colours.

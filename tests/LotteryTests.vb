@@ -120,6 +120,21 @@ Public Class LotteryTests
     End Sub
 
     <Fact>
+    Public Sub TheNextResultInTextDropsThePictureOfTheOneBefore()
+        QuickGame()
+        MltUse = 2 : MltMax = 3 : KanSetD()
+        MltGoSuu = 2 : AtaMlt(1) = 1 : AtaMlt(2) = 2 : WIN_NO = 1 : AtahyoFlg = True
+        AtaGamUse(0) = True : AtaGam(0) = Path.Combine(ProgramDir(), "w1.gif") : AtaGamUse(1) = False
+        Dim form As New SltHyo()
+        Answering(Sub() form.Show(), "OK")
+        Assert.NotNull(form.BackgroundImage)
+        Press(form, Keys.Space)
+        Assert.Null(form.BackgroundImage)
+        form.Close()
+        MltGoSuu = 1 : AtahyoFlg = False
+    End Sub
+
+    <Fact>
     Public Sub EscapeDuringADisplaySpinClosesTheScreen()
         QuickGame()
         停止時間 = 30 : KanSet1()
