@@ -773,7 +773,10 @@ Public Class SltMainDisp
             FS = New FileStream(My.Application.Info.DirectoryPath & "\" & "drmwork.bmp", FileMode.Open)
 
             DRMG(0).Image = Image.FromStream(FS)
+            ' Each decode reads the strip again from its start.
+            FS.Position = 0
             DRMG(1).Image = Image.FromStream(FS)
+            FS.Position = 0
             DRMG(2).Image = Image.FromStream(FS)
             FS.Close()
         End If

@@ -239,7 +239,10 @@ Public Class SltMainEdit
         Else
             fs = New System.IO.FileStream(My.Application.Info.DirectoryPath & "\drmwork.bmp", IO.FileMode.Open)
             DRMG(0).Image = Image.FromStream(fs)
+            ' Each decode reads the strip again from its start.
+            fs.Position = 0
             DRMG(1).Image = Image.FromStream(fs)
+            fs.Position = 0
             DRMG(2).Image = Image.FromStream(fs)
             fs.Close()
         End If
