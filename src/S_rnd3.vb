@@ -290,7 +290,7 @@ L0: '2014/12/12
             '馬ファイルSave                       2015/4/18　追加ソース②_2
             Select Case DrmSetFlg
                 ' Each drum set (0, 1, 2) writes its own strip file. Any other value leaves the
-                ' path empty, so Save fails and only the message appears.
+                ' path empty, so Save fails: the message appears and nothing is stored.
                 Case 0
                     FASF = My.Application.Info.DirectoryPath & "\" & "drmwork.bmp"
 
@@ -306,6 +306,8 @@ L0: '2014/12/12
         Catch ex As Exception
             Dim result As Long
             result = MsgBox("ドラム画像データが保存できません！", MsgBoxStyle.Exclamation, "エラー")
+            ' The callers then store nothing, as after a cancelled build.
+            PUT_CANCEL = True
             Exit Sub
         End Try
     End Sub
@@ -420,14 +422,13 @@ L0: '2014/12/12
         End If
 
         Drm_Pict_Set()
+        ' The strip is built and saved first, and only then is the drum count stored and the
+        ' settings written.
+        If PUT_CANCEL = False Then DRM_PICT_SAVE()     'ドラム画像を1つの画像に集約（起動時一回）
 
         If PUT_CANCEL = True Then
             PUT_CANCEL = False
         Else
-            ' The strip is built and saved first, and only then is the drum count stored and the
-            ' settings written.
-            DRM_PICT_SAVE()     'ドラム画像を1つの画像に集約（起動時一回）
-
             Drm_suu = NUN1.Text
             KanriWrite()
 
@@ -464,11 +465,11 @@ L0: '2014/12/12
         ' After a resolution change the strip is rebuilt at the new size, saved and stored with no
         ' prompt. Then the form closes.
         Drm_Pict_Set()
+        If PUT_CANCEL = False Then DRM_PICT_SAVE()
         If PUT_CANCEL = True Then
             PUT_CANCEL = False
         Else
             result = MsgBox("ドラムデータを画面解像度にあわました。", MsgBoxStyle.Information)
-            DRM_PICT_SAVE()
             KanriWrite()
         End If
 

@@ -18,6 +18,24 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub ADrumStripThatCannotBeSavedRegistersNothing()
+        FreshInstall()
+        Dim strip As String = Path.Combine(ProgramDir(), "drmwork.bmp")
+        File.Delete(strip) : Directory.CreateDirectory(strip)
+        Try
+            DrmSetFlg = 0
+            Dim form As New S_rnd3()
+            Answering(Sub() form.Show(), "OK")
+            form.NUN1.Value = 5
+            Assert.Equal({"確認", "エラー"}, Answering(Sub() form.CmdUpd.PerformClick(), "Yes", "OK"))
+        Finally
+            Directory.Delete(strip)
+        End Try
+        KanriRead()
+        Assert.Equal(7S, Drm_suu)
+    End Sub
+
+    <Fact>
     Public Sub MotionDialogSavesWhatItsControlsHold()
         FreshInstall()
         Dim form As New S_rnd4()
