@@ -749,7 +749,8 @@ ErrMsg:
                     End If
                 Else
                     Ret = MsgBox("自動設定できませんでした！" + Chr(13) + Chr(10) + "設定2-ドラムスピードでマニュアルで設定してください。", MsgBoxStyle.Information, "自動設定の範囲外")
-                    Me.Close()
+                    ' As after Escape: DRM_Stop saves nothing, and DRM_Start closes the form.
+                    FcEnd = True
                     Exit Sub
                 End If
             End If
@@ -772,7 +773,7 @@ ErrMsg:
                     Ret = MsgBox("自動設定できませんでした。" + Chr(13) + Chr(10) + _
                     "設定２－ドラムサイズ・位置/設定２－ドラムスピードで" + Chr(13) + Chr(10) + _
                     "マニュアルで設定してください。", MsgBoxStyle.Information, "自動設定の範囲外")
-                    Me.Close()
+                    FcEnd = True
                 End If
             End If
             If Rolltm - 0.1 <= 0.030 And Rolltm - 0.1 >= -0.04 Then
@@ -1122,7 +1123,9 @@ ErrMsg:
         ' speeds are TopSp, 1.15 times and 1.3 times. Example for level 5: intervals 13, 14, 16
         ' and speeds 36, 41.4, 46.8 before conversion to the stored types. Drums 2 and 3 therefore
         ' get slower settings than drum 1.
-        If A_main.DrmTstMode = 0 Or A_main.DrmTstMode = 1 Then
+        ' A measurement that moved the level leaves RollOk False: nothing is saved, and MainRoll
+        ' measures again on this form.
+        If RollOk = True And (A_main.DrmTstMode = 0 Or A_main.DrmTstMode = 1) Then
             ' Any value KanReadH loads into these six fields is overwritten before KanSetH runs.
             A_kankyou.KanReadH()
             A_main.回転間隔1 = RollWait(RollLV)
@@ -1144,7 +1147,7 @@ ErrMsg:
         End If
         ' The test modes hold the stopped drums for TMwaitMM(2000) before closing.
         If A_main.DrmTstMode >= 2 Then Ret = A_uty.TMwaitMM(2000) 'テストの終了
-        Me.Close()
+        If RollOk = True Then Me.Close()
     End Sub
     ''' <summary>
     ''' Sets BotNow, which the spin loops compare against. The label itself changes only when
