@@ -121,7 +121,8 @@ Public Class SltMainEdit
     End Sub
 
     ''' <summary>
-    ''' Only the reels and LB1 go on to the break. Any other control returns at once.
+    ''' Only the reels and LB1 go on to the break, and only under a debugger. Any other control
+    ''' returns at once.
     ''' </summary>
     Public Sub AllControl_MouseDown(ByVal sender As Object, _
             ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -131,7 +132,7 @@ Public Class SltMainEdit
             Case Else
                 Exit Sub
         End Select
-        Debugger.Break()
+        If Debugger.IsAttached Then Debugger.Break()
     End Sub
     Private Sub Data_Init()
 
@@ -341,6 +342,13 @@ ER_RTN:
             Drmg1.Parent = PicBack
             Drmg2.Parent = PicBack
             PicBack.Parent = PIC1
+            ' The frame and the reels cover the frame body, so their mouse events go on to PIC1's
+            ' handlers, in PIC1's coordinates.
+            For Each ctl As Control In New Control() {PicBack, Drmg0, Drmg1, Drmg2}
+                AddHandler ctl.MouseMove, Sub(s As Object, ev As MouseEventArgs) PIC1_MouseMove(PIC1, ToPic1(s, ev))
+                AddHandler ctl.MouseDown, Sub(s As Object, ev As MouseEventArgs) PIC1_MouseDown(PIC1, ToPic1(s, ev))
+                AddHandler ctl.MouseUp, Sub(s As Object, ev As MouseEventArgs) PIC1_MouseUp(PIC1, ToPic1(s, ev))
+            Next
             FcEnd = False
             HonEnd = False
             MltGoSuu = 1
@@ -538,6 +546,10 @@ ER_RTN:
         bRect.Height = h5
         Return bRect
     End Function
+    Private Function ToPic1(sender As Object, e As MouseEventArgs) As MouseEventArgs
+        Dim P As Point = PIC1.PointToClient(CType(sender, Control).PointToScreen(e.Location))
+        Return New MouseEventArgs(e.Button, e.Clicks, P.X, P.Y, e.Delta)
+    End Function
     Private Sub PIC1_MouseDown(sender As Object, e As MouseEventArgs) Handles PIC1.MouseDown
         ' マウスボタンを押されたときの座標を記録
         mouseDownPosition = e.Location
@@ -687,6 +699,12 @@ ER_RTN:
                 Case Else
                     Exit Select
             End Select
+            ' The frame and its outline take the new place and size, as GAMEN_SET_MAIN sets them.
+            PicBack.SetBounds(x1, y1, w1, h1)
+            wkx1 = x1 - WakuW / 2
+            wky1 = y1 - WakuW / 2
+            wkx2 = w1 + WakuW
+            wky2 = h1 + WakuW
 
         End If
 

@@ -88,6 +88,23 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub DraggingTheFrameBodyMovesTheFrame()
+        LotteryTests.QuickGame()
+        Dim form As New SltMainEdit()
+        Answering(Sub() form.Show(), "OK")
+        Dim frame As Control = form.PicBack
+        Dim left As Integer = frame.Left, top As Integer = frame.Top
+        Dim raise = Sub(c As Control, name As String, x As Integer, y As Integer)
+                        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+                    End Sub
+        raise(frame, "OnMouseMove", 20, 20)
+        raise(frame, "OnMouseDown", 20, 20)
+        raise(form.PIC1, "OnMouseUp", left + 50, top + 30)
+        Assert.Equal({left + 30, top + 10}, {frame.Left, frame.Top})
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub CountDialogSavesCountsAndRecomputesTheOdds()
         FreshInstall()
         Dim form As New S_rnd1()
