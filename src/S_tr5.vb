@@ -173,16 +173,9 @@ Public Class S_tr5
         End With
     End Sub
 
-    Private Sub OP4_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OP4.CheckedChanged
-        If OP4.Checked Then
-            CmdS0.Enabled = True
-        Else
-            CmdS0.Enabled = False
-        End If
-    End Sub
-
-    Private Sub OP11_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OP11.CheckedChanged
-        If OP11.Checked Then
+    ' The fifth auto mode (OP11) picks its sequence file as OP4 does.
+    Private Sub OP4_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OP4.CheckedChanged, OP11.CheckedChanged
+        If OP4.Checked Or OP11.Checked Then
             CmdS0.Enabled = True
         Else
             CmdS0.Enabled = False
